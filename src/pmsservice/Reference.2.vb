@@ -47,7 +47,7 @@ Namespace pmsservice
     
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
-    Public Delegate Sub asReturnRegistrationListFromDORLELIOCloudCompletedEventHandler(ByVal sender As Object, ByVal e As asReturnRegistrationListFromDORLELIOCloudCompletedEventArgs)
+    Public Delegate Sub asReturnRegistrationListFromPMSCloudCompletedEventHandler(ByVal sender As Object, ByVal e As asReturnRegistrationListFromPMSCloudCompletedEventArgs)
     
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")>  _
@@ -295,7 +295,7 @@ Namespace pmsservice
     
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCode("System.Web.Services", "4.8.9037.0")>  _
-    Public Delegate Sub JK_dorlelioGetInformationCompletedEventHandler(ByVal sender As Object, ByVal e As JK_dorlelioGetInformationCompletedEventArgs)
+    Public Delegate Sub JK_pmsGetInformationCompletedEventHandler(ByVal sender As Object, ByVal e As JK_pmsGetInformationCompletedEventArgs)
     
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCode("System.Web.Services", "4.8.9037.0")>  _
@@ -371,7 +371,7 @@ Namespace pmsservice
     
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCode("System.Web.Services", "4.8.9037.0")>  _
-    Public Delegate Sub jkRemoveFileOnDORLELIOCloudCompletedEventHandler(ByVal sender As Object, ByVal e As jkRemoveFileOnDORLELIOCloudCompletedEventArgs)
+    Public Delegate Sub jkRemoveFileOnPMSCloudCompletedEventHandler(ByVal sender As Object, ByVal e As jkRemoveFileOnPMSCloudCompletedEventArgs)
     
     '''<remarks/>
     <System.CodeDom.Compiler.GeneratedCode("System.Web.Services", "4.8.9037.0")>  _

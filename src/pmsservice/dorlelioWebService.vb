@@ -13,8 +13,8 @@ Namespace pmsservice
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Web.Services.WebServiceBindingAttribute(Name:="dorlelioWebServiceSoap", [Namespace]:="http://tempuri.org/")>  _
-    Partial Public Class dorlelioWebService
+     System.Web.Services.WebServiceBindingAttribute(Name:="pmsWebServiceSoap", [Namespace]:="http://tempuri.org/")>  _
+    Partial Public Class pmsWebService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
         ''' <summary>
@@ -54,11 +54,11 @@ Namespace pmsservice
         Private mpOpActiveStatusOperationCompleted As System.Threading.SendOrPostCallback
         
         ''' <summary>
-        ''' This field and its event belong only to JK_dorlelioGetInformation.
-        ''' dorlelioGetLicInformation and dorlelioGetSizeInformationForCloud further down each have
+        ''' This field and its event belong only to JK_pmsGetInformation.
+        ''' pmsGetLicInformation and pmsGetSizeInformationForCloud further down each have
         ''' their own.
         ''' </summary>
-        Private JK_dorlelioGetInformationOperationCompleted As System.Threading.SendOrPostCallback
+        Private JK_pmsGetInformationOperationCompleted As System.Threading.SendOrPostCallback
         
         Private SendSMSAdminOperationCompleted As System.Threading.SendOrPostCallback
         
@@ -82,9 +82,9 @@ Namespace pmsservice
         
         Private SendMailForSMSUtlOperationCompleted As System.Threading.SendOrPostCallback
         
-        Private jkRemoveFileOnDORLELIOCloudOperationCompleted As System.Threading.SendOrPostCallback
+        Private jkRemoveFileOnPMSCloudOperationCompleted As System.Threading.SendOrPostCallback
         
-        Private dorlelioReturnDesktopMailCredentialOperationCompleted As System.Threading.SendOrPostCallback
+        Private pmsReturnDesktopMailCredentialOperationCompleted As System.Threading.SendOrPostCallback
         
         Private asUploadPartialFileOnServerOperationCompleted As System.Threading.SendOrPostCallback
         
@@ -257,7 +257,7 @@ Namespace pmsservice
         
         Private asUploadFileOnPMSCLOUDOperationCompleted As System.Threading.SendOrPostCallback
         
-        Private asReturnRegistrationListFromDORLELIOCloudOperationCompleted As System.Threading.SendOrPostCallback
+        Private asReturnRegistrationListFromPMSCloudOperationCompleted As System.Threading.SendOrPostCallback
         
         Private asReturnRegistrationWiseFilesOperationCompleted As System.Threading.SendOrPostCallback
         
@@ -430,7 +430,7 @@ Namespace pmsservice
         
         Private asGetDetailsOfFirmByUniqueNoTagOperationCompleted As System.Threading.SendOrPostCallback
         
-        Private dorlelioGetSizeInformationForCloudOperationCompleted As System.Threading.SendOrPostCallback
+        Private pmsGetSizeInformationForCloudOperationCompleted As System.Threading.SendOrPostCallback
         
         ''' <summary>
         ''' The two TaxdiscountScheme uploads differ by one letter: mpUploadOrderToXML… and
@@ -458,20 +458,10 @@ Namespace pmsservice
         Private mpReturnTableDetailsTransactionDetailAutoRefreshOperationCompleted As System.Threading.SendOrPostCallback
         
         ''' <summary>
-        ''' dorlelioGetLicInformation completes through dorlelioGetLicInformationCompleted only. It
-        ''' shares nothing with JK_dorlelioGetInformation.
+        ''' pmsGetLicInformation completes through pmsGetLicInformationCompleted only. It
+        ''' shares nothing with JK_pmsGetInformation.
         ''' </summary>
-        Private dorlelioGetLicInformationOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private dorlelioUpdateDownlmOperationCompleted As System.Threading.SendOrPostCallback
-        
-        ''' <summary>
-        ''' This is the last operation callback in the list, together with mpSendMailAdmin1All
-        ''' below. Any new operation needs its own field of this type and its own matching event.
-        ''' </summary>
-        Private mpPerformNewRequestOperationCompleted As System.Threading.SendOrPostCallback
-        
-        Private mpSendMailAdmin1AllOperationCompleted As System.Threading.SendOrPostCallback
+        Private pmsGetLicInformationOperationCompleted As System.Threading.SendOrPostCallback
         
         ''' <summary>
         ''' Starts False, as every Boolean field does, so any check of it reads "not set explicitly"
@@ -479,416 +469,6 @@ Namespace pmsservice
         ''' setting. It is separate from the UseDefaultCredentials value itself.
         ''' </summary>
         Private useDefaultCredentialsSetExplicitly As Boolean
-        
-        ''' <summary>
-        ''' Each Completed event pairs with the callback field of the same stem: mpWriteToTextFile
-        ''' uses mpWriteToTextFileOperationCompleted, raises mpWriteToTextFileCompleted and takes
-        ''' mpWriteToTextFileCompletedEventHandler. The three names are tied only by spelling, so
-        ''' renaming one side renames none of the others. These events fire only for the
-        ''' asynchronous form of a call. A blocking call returns its value or throws directly, and
-        ''' no event is raised. With no handler attached, RaiseEvent does nothing, so the result of
-        ''' an asynchronous call with no subscriber is simply dropped.
-        ''' </summary>
-        Public Event mpWriteToTextFileCompleted As mpWriteToTextFileCompletedEventHandler
-        
-        ''' <summary>
-        ''' The library still delivers a failed or cancelled SOAP request through the same Completed
-        ''' event. A handler must therefore test for an error or cancellation before it uses any
-        ''' result.
-        ''' </summary>
-        Public Event mpUpdateExtraInfoMobCompleted As mpUpdateExtraInfoMobCompletedEventHandler
-        
-        Public Event mpUpdateExtraInfoEmailCompleted As mpUpdateExtraInfoEmailCompletedEventHandler
-        
-        Public Event mpUpdateExtraInfoLicCompleted As mpUpdateExtraInfoLicCompletedEventHandler
-        
-        Public Event mpUpdateExtraInfoMobEmailCompleted As mpUpdateExtraInfoMobEmailCompletedEventHandler
-        
-        ''' <summary>
-        ''' When several asynchronous calls are outstanding, their Completed events arrive in
-        ''' whatever order the server replies. Starting SendMail before mpSendSMS does not make
-        ''' SendMailCompleted fire first.
-        ''' </summary>
-        Public Event SendMailCompleted As SendMailCompletedEventHandler
-        
-        Public Event mpSendSMSCompleted As mpSendSMSCompletedEventHandler
-        
-        Public Event mpSendSMSAllCompleted As mpSendSMSAllCompletedEventHandler
-        
-        Public Event mpOpActiveAndOtpStatusCompleted As mpOpActiveAndOtpStatusCompletedEventHandler
-        
-        Public Event mpOpActiveStatusCompleted As mpOpActiveStatusCompletedEventHandler
-        
-        Public Event JK_dorlelioGetInformationCompleted As JK_dorlelioGetInformationCompletedEventHandler
-        
-        Public Event SendSMSAdminCompleted As SendSMSAdminCompletedEventHandler
-        
-        Public Event SendSMSAdminRegistrationCompleted As SendSMSAdminRegistrationCompletedEventHandler
-        
-        Public Event SendMailAdminRegistrationCompleted As SendMailAdminRegistrationCompletedEventHandler
-        
-        Public Event SendMailWithMultiAttachmentjkCompleted As SendMailWithMultiAttachmentjkCompletedEventHandler
-        
-        Public Event UploadFileOnServerjkCompleted As UploadFileOnServerjkCompletedEventHandler
-        
-        Public Event DeleteFileOnServerjkCompleted As DeleteFileOnServerjkCompletedEventHandler
-        
-        Public Event mailCredentialjkCompleted As mailCredentialjkCompletedEventHandler
-        
-        Public Event Get_ProductjkCompleted As Get_ProductjkCompletedEventHandler
-        
-        Public Event ValidateSmsActivationServiceCompleted As ValidateSmsActivationServiceCompletedEventHandler
-        
-        Public Event AutoUpdaterCredentialjkCompleted As AutoUpdaterCredentialjkCompletedEventHandler
-        
-        Public Event SendMailForSMSUtlCompleted As SendMailForSMSUtlCompletedEventHandler
-        
-        Public Event jkRemoveFileOnDORLELIOCloudCompleted As jkRemoveFileOnDORLELIOCloudCompletedEventHandler
-        
-        Public Event dorlelioReturnDesktopMailCredentialCompleted As dorlelioReturnDesktopMailCredentialCompletedEventHandler
-        
-        Public Event asUploadPartialFileOnServerCompleted As asUploadPartialFileOnServerCompletedEventHandler
-        
-        Public Event JK_WSCheckpmsdriveServicesCompleted As JK_WSCheckpmsdriveServicesCompletedEventHandler
-        
-        Public Event JK_WSChangepmsdrivePwdCompleted As JK_WSChangepmsdrivePwdCompletedEventHandler
-        
-        Public Event JK_WSPasswordProtectionUpdateCompleted As JK_WSPasswordProtectionUpdateCompletedEventHandler
-        
-        Public Event JK_SendCustomMailCompleted As JK_SendCustomMailCompletedEventHandler
-        
-        Public Event asReadBillOnCloudLocationCompleted As asReadBillOnCloudLocationCompletedEventHandler
-        
-        Public Event asCheckBillOnCloudActivationCompleted As asCheckBillOnCloudActivationCompletedEventHandler
-        
-        Public Event asUploadEcommerceFileOnServerCompleted As asUploadEcommerceFileOnServerCompletedEventHandler
-        
-        Public Event asUpdateEcommerceDataCompleted As asUpdateEcommerceDataCompletedEventHandler
-        
-        Public Event asGetEcommDataUploadPathCompleted As asGetEcommDataUploadPathCompletedEventHandler
-        
-        Public Event asUploadEcommerceProductImagesOnServer_230621Completed As asUploadEcommerceProductImagesOnServer_230621CompletedEventHandler
-        
-        Public Event asUploadEcommerceProductImagesOnServerCompleted As asUploadEcommerceProductImagesOnServerCompletedEventHandler
-        
-        Public Event asGetEcommTableListCompleted As asGetEcommTableListCompletedEventHandler
-        
-        ''' <summary>
-        ''' This event, the _RespClear_End event and the _RespClear event are raised independently.
-        ''' A caller that needs all three results must track each one separately.
-        ''' </summary>
-        Public Event SafexPaymentFromOtherLoacation_DataWithTextOnlyCompleted As SafexPaymentFromOtherLoacation_DataWithTextOnlyCompletedEventHandler
-        
-        Public Event SafexPaymentFromOtherLoacation_DataWithTextOnly_RespClear_EndCompleted As SafexPaymentFromOtherLoacation_DataWithTextOnly_RespClear_EndCompletedEventHandler
-        
-        Public Event SafexPaymentFromOtherLoacation_DataWithTextOnly_RespClearCompleted As SafexPaymentFromOtherLoacation_DataWithTextOnly_RespClearCompletedEventHandler
-        
-        Public Event SendMailElectionCompleted As SendMailElectionCompletedEventHandler
-        
-        Public Event SendMailWithAtt_CentralizedCompleted As SendMailWithAtt_CentralizedCompletedEventHandler
-        
-        ''' <summary>
-        ''' GetEcomOrderCompleted fires once per asynchronous fetch. Starting
-        ''' UpdateDownloadStatusEcomOrder before this event arrives means the two requests run in no
-        ''' guaranteed order on the server.
-        ''' </summary>
-        Public Event GetEcomOrderCompleted As GetEcomOrderCompletedEventHandler
-        
-        Public Event UpdateDownloadStatusEcomOrderCompleted As UpdateDownloadStatusEcomOrderCompletedEventHandler
-        
-        Public Event CheckCompanyNameEcomOrderCompleted As CheckCompanyNameEcomOrderCompletedEventHandler
-        
-        Public Event asGetOrderDatabaseNameCompleted As asGetOrderDatabaseNameCompletedEventHandler
-        
-        ''' <summary>
-        ''' If deletion of downloaded receipts is started from this handler, it runs only after the
-        ''' fetch has finished. Started elsewhere, it may reach the server first.
-        ''' </summary>
-        Public Event GetOnlineReceiptCompleted As GetOnlineReceiptCompletedEventHandler
-        
-        Public Event DeletedDownloadedOnlineReceiptCompleted As DeletedDownloadedOnlineReceiptCompletedEventHandler
-        
-        Public Event UpdateMoneyWithDownloadStatusCompleted As UpdateMoneyWithDownloadStatusCompletedEventHandler
-        
-        Public Event asCheckAndCreateDatabaseForOrderAppCompleted As asCheckAndCreateDatabaseForOrderAppCompletedEventHandler
-        
-        Public Event asCheckAndCreateDatabaseForOrderApp_G060521Completed As asCheckAndCreateDatabaseForOrderApp_G060521CompletedEventHandler
-        
-        Public Event asCompareAndCreateNewFieldsInTablesCompleted As asCompareAndCreateNewFieldsInTablesCompletedEventHandler
-        
-        Public Event GetNoReplyCredentialsCompleted As GetNoReplyCredentialsCompletedEventHandler
-        
-        Public Event GetLicenseWiseConnectionStringCompleted As GetLicenseWiseConnectionStringCompletedEventHandler
-        
-        Public Event HelloWorldCompleted As HelloWorldCompletedEventHandler
-        
-        Public Event asWSGetRemainingSMSCompleted As asWSGetRemainingSMSCompletedEventHandler
-        
-        ''' <summary>
-        ''' A handler must be attached to the event whose name matches the method actually started.
-        ''' Subscribing to asWSCheckServicesCompleted and then starting asWSCheckServices_G180914
-        ''' leaves the handler silent.
-        ''' </summary>
-        Public Event asWSCheckServices_G290515Completed As asWSCheckServices_G290515CompletedEventHandler
-        
-        Public Event asWSCheckServicesCompleted As asWSCheckServicesCompletedEventHandler
-        
-        Public Event asWSCheckServices_G05042019Completed As asWSCheckServices_G05042019CompletedEventHandler
-        
-        Public Event asWSCheckServices_G180914Completed As asWSCheckServices_G180914CompletedEventHandler
-        
-        Public Event asWSSendClientSMS_030715Completed As asWSSendClientSMS_030715CompletedEventHandler
-        
-        Public Event asWSSendClientSMSCompleted As asWSSendClientSMSCompletedEventHandler
-        
-        Public Event asWSSendClientSMSPROMOTIONALCompleted As asWSSendClientSMSPROMOTIONALCompletedEventHandler
-        
-        Public Event asWSGetOnlineSMSLinkCompleted As asWSGetOnlineSMSLinkCompletedEventHandler
-        
-        Public Event asReturnMessageForClientCompleted As asReturnMessageForClientCompletedEventHandler
-        
-        Public Event mpReadValidSMSGatewayLinkCompleted As mpReadValidSMSGatewayLinkCompletedEventHandler
-        
-        Public Event mpSendSMSAndMailFromClient_OldCompleted As mpSendSMSAndMailFromClient_OldCompletedEventHandler
-        
-        Public Event mpSendSMSAndMailFromClientCompleted As mpSendSMSAndMailFromClientCompletedEventHandler
-        
-        Public Event mpReturnOneSMSAllotmentDetailCompleted As mpReturnOneSMSAllotmentDetailCompletedEventHandler
-        
-        Public Event mpReturnAllSMSAllotmentDetailCompleted As mpReturnAllSMSAllotmentDetailCompletedEventHandler
-        
-        ''' <summary>
-        ''' Figures taken from this event and from the Used or Allocated events come from separate
-        ''' requests. They need not add up with one another if SMS were sent in between.
-        ''' </summary>
-        Public Event mpReturnTotalNoOfSmsRemainCompleted As mpReturnTotalNoOfSmsRemainCompletedEventHandler
-        
-        Public Event mpReturnTotalNoOfSmsUsedCompleted As mpReturnTotalNoOfSmsUsedCompletedEventHandler
-        
-        Public Event mpReturnTotalNoOfSmsAllocatedCompleted As mpReturnTotalNoOfSmsAllocatedCompletedEventHandler
-        
-        Public Event mpReturnTotalNoOfSmsConsumedCompleted As mpReturnTotalNoOfSmsConsumedCompletedEventHandler
-        
-        Public Event asGetFileUploadInformationForDesktopCompleted As asGetFileUploadInformationForDesktopCompletedEventHandler
-        
-        Public Event asSendMailFromClientCompleted As asSendMailFromClientCompletedEventHandler
-        
-        Public Event asUploadFileOnServerCompleted As asUploadFileOnServerCompletedEventHandler
-        
-        Public Event asSendSMSFromClientInvoicesCompleted As asSendSMSFromClientInvoicesCompletedEventHandler
-        
-        Public Event asGetMaxLimitOFSMSForCPanelCompleted As asGetMaxLimitOFSMSForCPanelCompletedEventHandler
-        
-        Public Event asSaveSMSHistoryCompleted As asSaveSMSHistoryCompletedEventHandler
-        
-        ''' <summary>
-        ''' A registration flow that needs both answers must wait for this event and for
-        ''' mpCheckDuplicateUserCompleted.
-        ''' </summary>
-        Public Event mpCheckDuplicateLicenceCompleted As mpCheckDuplicateLicenceCompletedEventHandler
-        
-        Public Event mpCheckDuplicateUserCompleted As mpCheckDuplicateUserCompletedEventHandler
-        
-        Public Event asGetClientsSMSDetailsCompleted As asGetClientsSMSDetailsCompletedEventHandler
-        
-        Public Event mpReturnCurrentAllowmentCompleted As mpReturnCurrentAllowmentCompletedEventHandler
-        
-        Public Event asSaveSMSDataIfSMSSentCompleted As asSaveSMSDataIfSMSSentCompletedEventHandler
-        
-        Public Event asWSSendClientSMS_NEWCompleted As asWSSendClientSMS_NEWCompletedEventHandler
-        
-        Public Event asUploadFileOnPMSCLOUDCompleted As asUploadFileOnPMSCLOUDCompletedEventHandler
-        
-        Public Event asReturnRegistrationListFromDORLELIOCloudCompleted As asReturnRegistrationListFromDORLELIOCloudCompletedEventHandler
-        
-        Public Event asReturnRegistrationWiseFilesCompleted As asReturnRegistrationWiseFilesCompletedEventHandler
-        
-        Public Event asReturnRegistrationAllWiseFilesCompleted As asReturnRegistrationAllWiseFilesCompletedEventHandler
-        
-        Public Event asUploadBillsOnCloudCompleted As asUploadBillsOnCloudCompletedEventHandler
-        
-        Public Event asUploadPartialFileOnPMSCLOUDCompleted As asUploadPartialFileOnPMSCLOUDCompletedEventHandler
-        
-        Public Event asReturnListOfFileToRestoreCompleted As asReturnListOfFileToRestoreCompletedEventHandler
-        
-        Public Event asReturnListOfFileToRestore_MultiRegCompleted As asReturnListOfFileToRestore_MultiRegCompletedEventHandler
-        
-        ''' <summary>
-        ''' This event can come before JK_WriteCloudInfoDataCompleted even when the write was
-        ''' started first, since replies are not ordered.
-        ''' </summary>
-        Public Event JK_ReadCloudInfoDataCompleted As JK_ReadCloudInfoDataCompletedEventHandler
-        
-        Public Event JK_WriteCloudInfoDataCompleted As JK_WriteCloudInfoDataCompletedEventHandler
-        
-        Public Event asValidateGUIDFromSeverWithClientEndCompleted As asValidateGUIDFromSeverWithClientEndCompletedEventHandler
-        
-        Public Event asReturnValuesCompleted As asReturnValuesCompletedEventHandler
-        
-        Public Event mpReturnLinkAndFileNameAccordintToPrjTypeCompleted As mpReturnLinkAndFileNameAccordintToPrjTypeCompletedEventHandler
-        
-        Public Event mpCheckLicenceAndReturnPRjTypeCompleted As mpCheckLicenceAndReturnPRjTypeCompletedEventHandler
-        
-        Public Event mpReturnSMSAllotCompleted As mpReturnSMSAllotCompletedEventHandler
-        
-        Public Event mpReturnEcomWebsiteCompleted As mpReturnEcomWebsiteCompletedEventHandler
-        
-        Public Event asGetOTPCompleted As asGetOTPCompletedEventHandler
-        
-        Public Event asSaveOTPLogCompleted As asSaveOTPLogCompletedEventHandler
-        
-        Public Event dmUploadXMLFileToWebCompleted As dmUploadXMLFileToWebCompletedEventHandler
-        
-        Public Event dmSaveStockXmlToDBfileCompleted As dmSaveStockXmlToDBfileCompletedEventHandler
-        
-        Public Event dmChangeFlagForDeletedInvoicesCompleted As dmChangeFlagForDeletedInvoicesCompletedEventHandler
-        
-        Public Event dmGetBillSetNameCompleted As dmGetBillSetNameCompletedEventHandler
-        
-        Public Event dmDownloadBillSettingPmswCompleted As dmDownloadBillSettingPmswCompletedEventHandler
-        
-        Public Event dmAutoDownloadXmlFileToWndCompleted As dmAutoDownloadXmlFileToWndCompletedEventHandler
-        
-        Public Event dmAutoDownloadXmlFileToWnd_MoneyCompleted As dmAutoDownloadXmlFileToWnd_MoneyCompletedEventHandler
-        
-        ''' <summary>
-        ''' Handlers for these table-detail events can run one after another in any order. Code that
-        ''' merges their results must not assume that an earlier-started table arrives first.
-        ''' </summary>
-        Public Event mpReturnTableDetailsCompleted As mpReturnTableDetailsCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsMoneyCompleted As mpReturnTableDetailsMoneyCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsPurchaseCompleted As mpReturnTableDetailsPurchaseCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsTransferinCompleted As mpReturnTableDetailsTransferinCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsTransferoutCompleted As mpReturnTableDetailsTransferoutCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsJournalCompleted As mpReturnTableDetailsJournalCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsVoucherCompleted As mpReturnTableDetailsVoucherCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsCreditCompleted As mpReturnTableDetailsCreditCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsDebitCompleted As mpReturnTableDetailsDebitCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsStockCompleted As mpReturnTableDetailsStockCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsPartyCompleted As mpReturnTableDetailsPartyCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsProductCompleted As mpReturnTableDetailsProductCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsOperatorCompleted As mpReturnTableDetailsOperatorCompletedEventHandler
-        
-        ''' <summary>
-        ''' Code that moves a file after a download and waits for this event must wait on the same
-        ''' variant it called. The two Dlnd forms raise different events.
-        ''' </summary>
-        Public Event mpMoveFileToProcessAfterDownloadCompleted As mpMoveFileToProcessAfterDownloadCompletedEventHandler
-        
-        Public Event mpGetAdminAppPermissionCompleted As mpGetAdminAppPermissionCompletedEventHandler
-        
-        Public Event mpUploadOrderToXMLCompleted As mpUploadOrderToXMLCompletedEventHandler
-        
-        Public Event mpUploadOrderToDatabaseCompleted As mpUploadOrderToDatabaseCompletedEventHandler
-        
-        Public Event mpConstrCompleted As mpConstrCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsGroupCompleted As mpReturnTableDetailsGroupCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsFromXMlCompleted As mpReturnTableDetailsFromXMlCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsSalesOperatorCompleted As mpReturnTableDetailsSalesOperatorCompletedEventHandler
-        
-        Public Event mpMoveFileToProcessAfterDlndCompleted As mpMoveFileToProcessAfterDlndCompletedEventHandler
-        
-        Public Event mpMoveFileToProcessAfterDlndOrdappCompleted As mpMoveFileToProcessAfterDlndOrdappCompletedEventHandler
-        
-        Public Event mpReturnCompanyDetailsCompleted As mpReturnCompanyDetailsCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsStockOthCompleted As mpReturnTableDetailsStockOthCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsProductOthCompleted As mpReturnTableDetailsProductOthCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsPartyOthCompleted As mpReturnTableDetailsPartyOthCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsGroupOthCompleted As mpReturnTableDetailsGroupOthCompletedEventHandler
-        
-        Public Event mpUploadOrderToXMLWithBatchCompleted As mpUploadOrderToXMLWithBatchCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsFromXMlWithNameCompleted As mpReturnTableDetailsFromXMlWithNameCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsAllOthCompleted As mpReturnTableDetailsAllOthCompletedEventHandler
-        
-        Public Event mpAdminNotificationToXMLCompleted As mpAdminNotificationToXMLCompletedEventHandler
-        
-        Public Event mpOrderNotificationToXMLCompleted As mpOrderNotificationToXMLCompletedEventHandler
-        
-        ''' <summary>
-        ''' This event says nothing about any dmSetUpdateInfo call that is still pending.
-        ''' </summary>
-        Public Event dmFetchUpdateInfoCompleted As dmFetchUpdateInfoCompletedEventHandler
-        
-        Public Event dmSetUpdateInfoCompleted As dmSetUpdateInfoCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsFromAllOthCompleted As mpReturnTableDetailsFromAllOthCompletedEventHandler
-        
-        Public Event mpUploadMoneyreciptToXMLCompleted As mpUploadMoneyreciptToXMLCompletedEventHandler
-        
-        Public Event mpUploadMoneyreciptToXML_051116Completed As mpUploadMoneyreciptToXML_051116CompletedEventHandler
-        
-        Public Event mpUploadOrderToXMLWithBatchAndTaxdiscountCompleted As mpUploadOrderToXMLWithBatchAndTaxdiscountCompletedEventHandler
-        
-        ''' <summary>
-        ''' A caller that must save the data before uploading the file has to chain the second call
-        ''' from this handler. Starting both at once gives no order.
-        ''' </summary>
-        Public Event dmSaveGstr1DataCompleted As dmSaveGstr1DataCompletedEventHandler
-        
-        Public Event dmUploadGSTFileToWebCompleted As dmUploadGSTFileToWebCompletedEventHandler
-        
-        Public Event dmSaveGstr2DataCompleted As dmSaveGstr2DataCompletedEventHandler
-        
-        Public Event asGetDetailsOfFirmByUniqueNoTagCompleted As asGetDetailsOfFirmByUniqueNoTagCompletedEventHandler
-        
-        Public Event dorlelioGetSizeInformationForCloudCompleted As dorlelioGetSizeInformationForCloudCompletedEventHandler
-        
-        ''' <summary>
-        ''' Subscribe to the event whose name matches the upload method actually started. The "P"
-        ''' form and the plain form never share completions.
-        ''' </summary>
-        Public Event mpUploadOrderToXMLWithBatchAndTaxdiscountSchemeCompleted As mpUploadOrderToXMLWithBatchAndTaxdiscountSchemeCompletedEventHandler
-        
-        Public Event mpUploadPOrderToXMLWithBatchAndTaxdiscountSchemeCompleted As mpUploadPOrderToXMLWithBatchAndTaxdiscountSchemeCompletedEventHandler
-        
-        ''' <summary>
-        ''' A screen that refreshes through both the plain and the "1" form must subscribe to both
-        ''' events. Each event reports only its own call.
-        ''' </summary>
-        Public Event mpReturnTableDetailsMasterAutoRefreshCompleted As mpReturnTableDetailsMasterAutoRefreshCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsTransactionAutoRefreshCompleted As mpReturnTableDetailsTransactionAutoRefreshCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsOthMasterAutoRefreshCompleted As mpReturnTableDetailsOthMasterAutoRefreshCompletedEventHandler
-        
-        Public Event mpReturnTableDetailsMasterAutoRefresh1Completed As mpReturnTableDetailsMasterAutoRefresh1CompletedEventHandler
-        
-        Public Event mpReturnTableDetailsTransactionAutoRefresh1Completed As mpReturnTableDetailsTransactionAutoRefresh1CompletedEventHandler
-        
-        Public Event mpReturnTableDetailsTransactionDetailAutoRefreshCompleted As mpReturnTableDetailsTransactionDetailAutoRefreshCompletedEventHandler
-        
-        Public Event dorlelioGetLicInformationCompleted As dorlelioGetLicInformationCompletedEventHandler
-        
-        Public Event dorlelioUpdateDownlmCompleted As dorlelioUpdateDownlmCompletedEventHandler
-        
-        Public Event mpPerformNewRequestCompleted As mpPerformNewRequestCompletedEventHandler
-        
-        ''' <summary>
-        ''' An event added for a new operation must follow the same naming as its callback field, so
-        ''' that the two stay paired by stem.
-        ''' </summary>
-        Public Event mpSendMailAdmin1AllCompleted As mpSendMailAdmin1AllCompletedEventHandler
         
     End Class
     
