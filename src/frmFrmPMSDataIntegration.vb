@@ -21,7 +21,7 @@ Partial Public Class frmFrmPMSDataIntegration
         Dim dtSpecial As New DataTable()
         Dim DtTempTable As New DataTable()
 
-        Dim pmsWebService As New pmsWebService
+        Dim pmsWebService As New pmsservice.pmsWebService
         Dim Sql As String
 
         Dim cmd As New OleDbCommand
@@ -191,7 +191,7 @@ Partial Public Class frmFrmPMSDataIntegration
     ''' </summary>
     Private Sub RunDevelopmentDataAudit(localConnectionString As String,
                                         registrationNumber As String,
-                                        receiver As pmsWebService,
+                                        receiver As pmsservice.pmsWebService,
                                         uploadAuthorization As EcommerceUploadAuthorizationSession,
                                         tableFields As IDictionary(Of String, IList(Of String)),
                                         failures As IList(Of String))
@@ -206,7 +206,7 @@ Partial Public Class frmFrmPMSDataIntegration
                 Application.DoEvents()
                 Dim fields = EcommerceUploadDataAudit.SerializeFieldNames(sourceEntry.Value)
                 Dim localResult = ExecuteResponsiveOperation(
-                    Function() EcommerceDataIntegrationServices.ComputeLocalTableDataHash(localConnectionString, tableName, sourceEntry.Value),
+                    Function() EcommerceUploadDataAudit.ComputeLocal(localConnectionString, tableName, sourceEntry.Value),
                     "Hashing local data for " & tableName & "...",
                     "Local development audit for " & tableName)
                 Dim fieldsHash = EcommerceUploadDataAudit.ComputePayloadSha256(fields)
@@ -242,7 +242,7 @@ Partial Public Class frmFrmPMSDataIntegration
 
     Private Sub RunDevelopmentImageAudit(localConnectionString As String,
                                          registrationNumber As String,
-                                         receiver As pmsWebService,
+                                         receiver As pmsservice.pmsWebService,
                                          uploadAuthorization As EcommerceUploadAuthorizationSession,
                                          failures As IList(Of String),
                                          missingLocalImageNames As ISet(Of String))
@@ -429,7 +429,7 @@ Partial Public Class frmFrmPMSDataIntegration
     ''' Uploads a product image in bounded chunks as a fallback, starting
     ''' again from the beginning after a transient failure.
     ''' </summary>
-    Private Function asUploadEcommerceProductImageOnCloudV2Chunks(fullFileName As String, fileName As String, fingerprint As ProductImageFingerprint, receiver As pmsWebService, authorization As EcommerceUploadAuthorizationSession) As String
+    Private Function asUploadEcommerceProductImageOnCloudV2Chunks(fullFileName As String, fileName As String, fingerprint As ProductImageFingerprint, receiver As pmsservice.pmsWebService, authorization As EcommerceUploadAuthorizationSession) As String
         If receiver Is Nothing Then Return "FAILED|VALIDATION|Image receiver is unavailable."
         If authorization Is Nothing Then Return "FAILED|AUTH|Image authorization is unavailable."
         Dim lastResponse = "FAILED|TRANSIENT|Authenticated image fallback did not complete."
