@@ -1,0 +1,40 @@
+-- Stand-in for the company's Access database (and the licence's remote SQL Server database):
+-- the tables and columns lannoNo's jobs read and write, as an SQLite schema for the OleDb
+-- stand-in of stubs/OleDb. Declared types give the .NET types the code expects:
+-- Long int, Integer smallint, Double double, Currency money, Yes/No bit, Date/Time datetime,
+-- Text(n) varchar(n), Memo text, AutoNumber integer primary key autoincrement.
+-- Make a file with:  sqlite3 company.accdb < stubs/pms-company.sql
+
+CREATE TABLE company (name varchar(100), phone1 varchar(30), sectorname varchar(100));
+
+CREATE TABLE [group] (gno int PRIMARY KEY, groupname varchar(100));
+
+CREATE TABLE party (pcode int PRIMARY KEY, pname varchar(100), address1 varchar(100), address2 varchar(100),
+  city varchar(50), state varchar(50), stdcode varchar(10), email varchar(100), debit money, credit money,
+  bname varchar(100), baccount varchar(50), opening money, odate datetime, accounttype int, ceregno varchar(50),
+  [range] varchar(50), ecc varchar(50), transport varchar(100), cdate datetime, partydistrict varchar(50),
+  creditlimit money, creditdays int, msrno int, prefby varchar(50), less double, [status] varchar(20),
+  billingon varchar(20), contactperson varchar(100), billwisedetail bit, dropening money, cropening money,
+  phone1 varchar(30), phone2 varchar(30), phone3 varchar(30), pincode varchar(10), faxno varchar(30),
+  cstno varchar(50), bstno varchar(50), accountorder int, interestrate double, dlno varchar(50), billsforlock int,
+  PrintName varchar(100), LockingDays int, dlno2 varchar(50), address3 varchar(100), Supplier varchar(100),
+  Validupto1 datetime, Validupto2 datetime, FoodLicenceNo varchar(50), monthlygross money, sqlflag int, sqlite int,
+  dl1valid datetime, dl2valid datetime, refcode varchar(50), baccountNo varchar(50), bbranchName varchar(100),
+  bbranchcode varchar(50), IFSCCODE varchar(20), statecode varchar(10), ImgPartyPath varchar(255),
+  PLACEOFSUPPLY varchar(50), PLACEOFDELIVERY varchar(50), gstintype varchar(20), Aadhaarno varchar(20),
+  pancardno varchar(20), partytype varchar(20), SEZTYPE varchar(20), UINNO varchar(30), FoodLicenseExpDate datetime,
+  PartyDistanceInKM double, TransModeNo varchar(20), Modoftransport varchar(20), Depreciation double,
+  prodRateYesNo bit, groupProdTaxYesNo bit, compNameYesNo bit, extraAdjYesNo bit, oprCreditLimitYesNo bit,
+  defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer bit);
+
+CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100));
+
+CREATE TABLE stock (pno1 int);
+
+CREATE TABLE AppUser (Code integer PRIMARY KEY AUTOINCREMENT, UserID varchar(50), EmailId varchar(100), MobileNo varchar(20), PassCode varchar(50),
+  UserName varchar(100), PartyCode int, UserGroup int, AllowAppLogin int, CreationDate datetime);
+
+CREATE TABLE webRelatedParameter (FIELDNAME1 varchar(100), FIELDVALUE1 double, FiledValue2 varchar(255),
+  FiledUsedName varchar(255), FIELDVALUE3 text, Description varchar(255));
+
+CREATE TABLE parameter2 (FIELDNAME1 varchar(100), FIELDVALUE1 double, FILEDVALUE2 varchar(255));
