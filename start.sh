@@ -1,11 +1,15 @@
 #!/usr/bin/env bash
-# Starts lannoNo under Mono with the arguments given (see README.md). With the plain command line
-# "<company connection string>" <registration no>, a company file named by its Data Source that
-# does not exist yet is made from stubs/pms-company.sql.
-set -euo pipefail
+# Starts lannoNo under Mono with the arguments given (see README.md), with the stand-in web service
+# of stubs/PmsServer on 127.0.0.1:18731 (started here unless it already runs, stopped when the
+# program ends; its data in $PMS_SERVER_DATA, default ~/.lannoNo/server). With the plain command
+# line "<company connection string>" <registration no>, a company file named by its Data Source
+# that does not exist yet is made from stubs/pms-company.sql.
+set -uo pipefail
 cd "$(dirname "$0")"
 exe=src/bin/Debug/net48/lannoNo.exe
+server=stubs/PmsServer/bin/Debug/net48/PmsServer.exe
 [ -f "$exe" ] || dotnet build src/lannoNo.vbproj -nologo -v q >&2
+[ -f "$server" ] || dotnet build stubs/PmsServer/PmsServer.vbproj -nologo -v q >&2
 if [ $# -ge 1 ]; then
   company="$(sed -nE 's/.*Data Source=([^;]*).*/\1/ip' <<<"$1" | tr '\\' '/')"
   if [ -n "$company" ] && [ ! -e "$company" ]; then
@@ -13,5 +17,13 @@ if [ $# -ge 1 ]; then
     sqlite3 "$company" < stubs/pms-company.sql
   fi
 fi
-export MONO_IOMAP=all LANG=en_IN.UTF-8
-exec mono "$exe" "$@"
+data="${PMS_SERVER_DATA:-$HOME/.lannoNo/server}"
+if ! (exec 3<>/dev/tcp/127.0.0.1/18731) 2>/dev/null; then
+  mkdir -p "$data"
+  mono "$server" 18731 "$data" >>"$data/server.log" 2>&1 &
+  server_pid=$!
+  trap 'kill $server_pid 2>/dev/null' EXIT
+  for _ in $(seq 1 100); do (exec 3<>/dev/tcp/127.0.0.1/18731) 2>/dev/null && break; sleep 0.1; done
+fi
+export MONO_IOMAP=all LANG=en_IN.UTF-8 http_proxy=http://127.0.0.1:18731 no_proxy=
+mono "$exe" "$@"

@@ -109,3 +109,91 @@ Friend Module FormDriver
         Loop While DateTime.UtcNow < until
     End Sub
 End Module
+
+''' <summary>
+''' The stand-in web service (stubs/PmsServer) on a free loopback port with a data folder of its
+''' own, with lannoNo's service settings pointed at it; stopped on Dispose.
+''' </summary>
+Friend NotInheritable Class StandInServer
+    Implements IDisposable
+
+    Public ReadOnly DataFolder As String
+    Public ReadOnly Port As Integer
+    Private ReadOnly _process As Process
+
+    Public Sub New()
+        DataFolder = IO.Path.Combine(IO.Path.GetTempPath(), "lannoNo-server-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(DataFolder)
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim start As New ProcessStartInfo("mono", """" & ServerExe() & """ " & Port.ToString() & " """ & DataFolder & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        _process = Process.Start(start)
+        Dim ready = DateTime.UtcNow.AddSeconds(30)
+        Do
+            Try
+                Using client As New Net.Sockets.TcpClient("127.0.0.1", Port)
+                    Exit Do
+                End Using
+            Catch ex As Net.Sockets.SocketException
+                If DateTime.UtcNow > ready OrElse _process.HasExited Then Throw New InvalidOperationException("The stand-in server did not start.", ex)
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
+        For Each name In New String() {"lannoNo_pmsservice_pmsWebService", "lannoNo_PmsAppServices_pmsWebService"}
+            lannoNo.My.MySettings.Default(name) = Url
+        Next
+    End Sub
+
+    Public ReadOnly Property Url As String
+        Get
+            Return "http://127.0.0.1:" & Port.ToString() & "/pmswebservice.asmx"
+        End Get
+    End Property
+
+    Private Shared Function ServerExe() As String
+        Dim folder As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        While folder IsNot Nothing AndAlso Not IO.Directory.Exists(IO.Path.Combine(folder.FullName, "stubs", "PmsServer"))
+            folder = folder.Parent
+        End While
+        Return IO.Path.Combine(folder.FullName, "stubs", "PmsServer", "bin", "Debug", "net48", "PmsServer.exe")
+    End Function
+
+    ''' <summary>
+    ''' Runs SQL on the server's SQLite file, as a tester fills it.
+    ''' </summary>
+    Public Sub Execute(sql As String, ParamArray values As Object())
+        Using connection As New SqliteConnection("Data Source=" & IO.Path.Combine(DataFolder, "pmsserver.db"))
+            connection.Open()
+            Using command = connection.CreateCommand()
+                command.CommandText = sql
+                For index = 0 To values.Length - 1
+                    command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
+                Next
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Public Function Query(sql As String) As DataTable
+        Dim table As New DataTable()
+        Using adapter As New SqliteDataAdapter(sql, "Data Source=" & IO.Path.Combine(DataFolder, "pmsserver.db"))
+            adapter.Fill(table)
+        End Using
+        Return table
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            If Not _process.HasExited Then _process.Kill()
+            _process.WaitForExit(5000)
+        Catch
+        End Try
+        Try
+            IO.Directory.Delete(DataFolder, True)
+        Catch
+        End Try
+    End Sub
+End Class

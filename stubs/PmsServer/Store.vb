@@ -1,0 +1,74 @@
+' Part of the stand-in web service (see Program.vb): its SQLite file and files folder.
+Imports System.Text.RegularExpressions
+Imports Mono.Data.Sqlite
+
+Public NotInheritable Class Store
+
+    Public Shared DataFolder As String
+    Public Shared BaseUrl As String
+
+    Private Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' Makes pmsserver.db from pmsserver.sql and the files folder when they are missing.
+    ''' </summary>
+    Public Shared Sub Prepare(folder As String)
+        DataFolder = folder
+        Directory.CreateDirectory(FilesFolder)
+        If File.Exists(DatabaseFile) Then Return
+        Using connection As New SqliteConnection("Data Source=" & DatabaseFile)
+            connection.Open()
+            Using command = connection.CreateCommand()
+                command.CommandText = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pmsserver.sql"))
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Public Shared ReadOnly Property DatabaseFile As String
+        Get
+            Return Path.Combine(DataFolder, "pmsserver.db")
+        End Get
+    End Property
+
+    Public Shared ReadOnly Property FilesFolder As String
+        Get
+            Return Path.Combine(DataFolder, "files")
+        End Get
+    End Property
+
+    Public Shared Function Open() As SqliteConnection
+        Dim connection As New SqliteConnection("Data Source=" & DatabaseFile & ";Default Timeout=30")
+        connection.Open()
+        Return connection
+    End Function
+
+    ''' <summary>
+    ''' Runs a query of the SQL Server dialect the clients send (ISNULL) and names the table, as
+    ''' XML serialization of a DataTable needs.
+    ''' </summary>
+    Public Shared Function Query(sql As String, ParamArray values As Object()) As DataTable
+        Dim table As New DataTable("Table")
+        Using connection = Open(), command = connection.CreateCommand()
+            command.CommandText = Regex.Replace(sql, "\bISNULL\s*\(", "IFNULL(", RegexOptions.IgnoreCase)
+            For index = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
+            Next
+            Using reader = command.ExecuteReader()
+                table.Load(reader)
+            End Using
+        End Using
+        Return table
+    End Function
+
+    Public Shared Function Execute(sql As String, ParamArray values As Object()) As Integer
+        Using connection = Open(), command = connection.CreateCommand()
+            command.CommandText = sql
+            For index = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
+            Next
+            Return command.ExecuteNonQuery()
+        End Using
+    End Function
+End Class
