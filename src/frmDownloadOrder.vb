@@ -347,14 +347,14 @@ Public Class frmDownloadOrder
                                 Dim res As Double = dt.Compute("Sum(Quantity)", "")
                                 If res > 0 Then
                                     cnt1 = 0
-                                    Do While q1 = 0
+                                    Do
                                         q1 = IIf(IsDBNull(dt.Rows(cnt1).Item("Quantity")), 0, Convert.ToDouble(dt.Rows(cnt1).Item("Quantity")))
                                         ItemMrp = IIf(IsDBNull(dt.Rows(cnt1).Item("SaleRate")), 0, Convert.ToDouble(dt.Rows(cnt1).Item("SaleRate")))
                                         ItemRate = IIf(IsDBNull(dt.Rows(cnt1).Item("NetRate")), 0, Convert.ToDouble(dt.Rows(cnt1).Item("NetRate")))
                                         ItemGross = ItemQty * ItemMrp
                                         BatchNo = IIf(IsDBNull(dt.Rows(cnt1).Item("batchno")), "", dt.Rows(cnt1).Item("batchno"))
                                         cnt1 = cnt1 + 1
-                                    Loop
+                                    Loop While q1 = 0
                                 Else
                                     cnt1 = 0
                                     ItemMrp = IIf(IsDBNull(dt.Rows(cnt1).Item("SaleRate")), 0, Convert.ToDouble(dt.Rows(cnt1).Item("SaleRate")))
@@ -496,10 +496,10 @@ Public Class frmDownloadOrder
             dmCalculateMultiDiscountBasedOnPlan = Format(expDis, "########0.00###")
         Else
             If cnt > 0 Then
-                disc1 = dtPlanDiscount.Rows(0).Item("disc1").Value
-                disc2 = dtPlanDiscount.Rows(0).Item("disc2").Value
-                disc3 = dtPlanDiscount.Rows(0).Item("disc3").Value
-                disc4 = dtPlanDiscount.Rows(0).Item("disc4").Value
+                disc1 = dtPlanDiscount.Rows(0).Item("disc1")
+                disc2 = dtPlanDiscount.Rows(0).Item("disc2")
+                disc3 = dtPlanDiscount.Rows(0).Item("disc3")
+                disc4 = dtPlanDiscount.Rows(0).Item("disc4")
             End If
             If disc1 > 0 Or disc2 > 0 Or disc3 > 0 Or disc4 > 0 Then
                 Dim PlanTot As Double = 100

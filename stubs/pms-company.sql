@@ -25,11 +25,35 @@ CREATE TABLE party (pcode int PRIMARY KEY, pname varchar(100), address1 varchar(
   pancardno varchar(20), partytype varchar(20), SEZTYPE varchar(20), UINNO varchar(30), FoodLicenseExpDate datetime,
   PartyDistanceInKM double, TransModeNo varchar(20), Modoftransport varchar(20), Depreciation double,
   prodRateYesNo bit, groupProdTaxYesNo bit, compNameYesNo bit, extraAdjYesNo bit, oprCreditLimitYesNo bit,
-  defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer bit);
+  defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer varchar(50));
 
-CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100));
+CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100), saletax varchar(50));
 
-CREATE TABLE stock (pno1 int);
+CREATE TABLE stock (pno1 int, pno2 int, batchno varchar(50), ExpDate datetime, entdate datetime, Quantity double,
+  SaleRate double, NetRate double);
+
+CREATE TABLE taxplan (taxname varchar(50), orderby int, account int, schemewisetaxplan int, TaxInQty double,
+  taxsur int, afterbefore int, taxonrate int, taxonfree int, calculateon int, LessPerOnAmt double, [percent] double);
+
+CREATE TABLE saleplan ([name] varchar(50), disc1 int, disc2 int, disc3 int, disc4 int);
+
+-- Numbers held by entries in progress on other machines: sno is "[table]" and the number.
+CREATE TABLE xxx (sno varchar(50), [no] varchar(50), name varchar(50));
+
+CREATE TABLE orderin (SNO int, [DATE] datetime, PCODE int, CALCULATIONON varchar(20), NOOFITEM int, TOTAL money,
+  GROSS money, NARRATION varchar(200), REFNO varchar(50), PRODWISETAX money, ROUNDEDOFF money,
+  prodwisediscount money, salespersonno int);
+
+CREATE TABLE orderindetail (SNO int, PNO1 int, BATCHNO varchar(50), QUANTITY double, RATE double, NETRATE double,
+  NETAMOUNT money, TAXPER varchar(50), TAX money, AMOUNT money, PRODUCTPOS int, discountper double, discount money,
+  ActualRate double, qtyType varchar(10), Discount1 double, Discount2 double, Discount3 double, Discount4 double,
+  Discount1Amt money, Discount2Amt money, Discount3Amt money, Discount4Amt money);
+
+CREATE TABLE [money] (mno varchar(20), mdate datetime, mop varchar(20), mopbank varchar(20), narration varchar(200),
+  noofitem int, FromWhere int, SalesPersonNo int, CSNO double, WEBMNO varchar(50));
+
+CREATE TABLE moneydetail (mno varchar(20), MDATE datetime, acctype varchar(10), pcode int, dramount money,
+  cramount money, PAID money);
 
 CREATE TABLE AppUser (Code integer PRIMARY KEY AUTOINCREMENT, UserID varchar(50), EmailId varchar(100), MobileNo varchar(20), PassCode varchar(50),
   UserName varchar(100), PartyCode int, UserGroup int, AllowAppLogin int, CreationDate datetime);

@@ -53,7 +53,7 @@ Namespace Global.System.Data.OleDb
                 Dim part As String = parts(index)
                 If IsQuoted(part) Then Continue For
                 part = IsoDateLiteral.Replace(part, Function(m) DateText(CInt(m.Groups(1).Value), CInt(m.Groups(2).Value), CInt(m.Groups(3).Value), m))
-                part = DateLiteral.Replace(part, Function(m) DateText(CInt(m.Groups(3).Value), CInt(m.Groups(1).Value), CInt(m.Groups(2).Value), m))
+                part = DateLiteral.Replace(part, Function(m) UsDateText(m))
                 part = TimeLiteral.Replace(part, Function(m) "'1899-12-30 " & CInt(m.Groups(1).Value).ToString("00") & ":" & m.Groups(2).Value & ":" & If(m.Groups(3).Success, m.Groups(3).Value, "00") & "'")
                 part = CastAsDate.Replace(part, "date($1)")
                 part = IsNullCall.Replace(part, "IFNULL(")
@@ -71,6 +71,17 @@ Namespace Global.System.Data.OleDb
             End If
             placeholderCount = counter
             Return result
+        End Function
+
+        ''' <summary>
+        ''' #month/day/year#, read as day/month/year when the first number cannot be a month, as
+        ''' Access reads it.
+        ''' </summary>
+        Private Shared Function UsDateText(m As Match) As String
+            Dim month As Integer = CInt(m.Groups(1).Value)
+            Dim day As Integer = CInt(m.Groups(2).Value)
+            If month > 12 AndAlso day <= 12 Then Return DateText(CInt(m.Groups(3).Value), day, month, m)
+            Return DateText(CInt(m.Groups(3).Value), month, day, m)
         End Function
 
         Private Shared Function DateText(year As Integer, month As Integer, day As Integer, m As Match) As String
