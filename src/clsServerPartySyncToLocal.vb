@@ -716,17 +716,18 @@ Public Class clsServerPartySyncToLocal
             ElseIf DataType = "System.DateTime" Then
                 If ForSql Then
                     ' A value at exactly midnight is written as a date only: quoted yyyy-MM-dd
-                    ' when ForSql is set, #MM/dd/yyyy# otherwise.
+                    ' when ForSql is set, #MM/dd/yyyy# otherwise. Another value keeps its date and
+                    ' time; a time of day alone (a date before 1901) is written as the time only.
                     If Convert.ToDateTime(r(colname)).TimeOfDay.TotalSeconds = 0 Then
                         strRet = "'" & Convert.ToDateTime(r(colname)).ToString("yyyy-MM-dd") & "',"
                     Else
-                        strRet = "'" & Convert.ToDateTime(r(colname)).ToString("HH:mm:ss") & "',"
+                        strRet = "'" & Convert.ToDateTime(r(colname)).ToString(If(Convert.ToDateTime(r(colname)).Year > 1900, "yyyy-MM-dd HH:mm:ss", "HH:mm:ss")) & "',"
                     End If
                 Else
                     If Convert.ToDateTime(r(colname)).TimeOfDay.TotalSeconds = 0 Then
                         strRet = "#" & Convert.ToDateTime(r(colname)).ToString("MM/dd/yyyy") & "#,"
                     Else
-                        strRet = "#" & Convert.ToDateTime(r(colname)).ToString("HH:mm:ss") & "#,"
+                        strRet = "#" & Convert.ToDateTime(r(colname)).ToString(If(Convert.ToDateTime(r(colname)).Year > 1900, "MM/dd/yyyy HH:mm:ss", "HH:mm:ss")) & "#,"
                     End If
                 End If
             ElseIf DataType = "System.Boolean" Then
@@ -761,14 +762,14 @@ Public Class clsServerPartySyncToLocal
                     If Convert.ToDateTime(r(colname)).TimeOfDay.TotalSeconds = 0 Then
                         strRet = "[" & colname & "]=" & "#" & Convert.ToDateTime(r(colname)).ToString("MM/dd/yyyy") & "#,"
                     Else
-                        strRet = "[" & colname & "]=" & "#" & Convert.ToDateTime(r(colname)).ToString("HH:mm:ss") & "#,"
+                        strRet = "[" & colname & "]=" & "#" & Convert.ToDateTime(r(colname)).ToString(If(Convert.ToDateTime(r(colname)).Year > 1900, "MM/dd/yyyy HH:mm:ss", "HH:mm:ss")) & "#,"
                     End If
 
                 Else
                     If Convert.ToDateTime(r(colname)).TimeOfDay.TotalSeconds = 0 Then
                         strRet = "[" & colname & "]=" & "'" & Convert.ToDateTime(r(colname)).ToString("yyyy-MM-dd") & "',"
                     Else
-                        strRet = "[" & colname & "]=" & "'" & Convert.ToDateTime(r(colname)).ToString("HH:mm:ss") & "',"
+                        strRet = "[" & colname & "]=" & "'" & Convert.ToDateTime(r(colname)).ToString(If(Convert.ToDateTime(r(colname)).Year > 1900, "yyyy-MM-dd HH:mm:ss", "HH:mm:ss")) & "',"
                     End If
                 End If
             ElseIf DataType = "System.Boolean" Then

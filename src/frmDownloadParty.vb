@@ -60,6 +60,12 @@ Public Class frmDownloadParty
 
         ' The local connection string goes first and the remote one second.
         ser.SyncDownPartyData(strLocalConnectionString, strConnectionString)
+
+        ' Parties created online after the last local one wait in dsOnlineParty for Download Party.
+        Dim WsApp As New PmsAppServices.pmsWebService
+        WsApp.Url = PmsWeb.asReturnValues(MailModule.RegistrationNo, 1, 3) & "/pmswebservice.asmx"
+        Dim lastRecord As String = pmsFillDataTable("Select max(pcode) as tot from party", strLocalConnectionString).Rows(0)("tot").ToString
+        dsOnlineParty = WsApp.GetOnlineParty(MailModule.RegistrationNo, lastRecord)
     End Sub
 
     ''' <summary>

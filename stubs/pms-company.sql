@@ -7,24 +7,33 @@
 
 CREATE TABLE company (name varchar(100), phone1 varchar(30), sectorname varchar(100));
 
+CREATE TABLE PartyCreditdetail (pcode int, billtype varchar(20), creditlimit money DEFAULT 0, creditdays int DEFAULT 0);
+
+CREATE TABLE JobStatusMaster (SerialNo int PRIMARY KEY, StatusName varchar(50), Active bit DEFAULT 0);
+
+CREATE TABLE partydetail (pcode int PRIMARY KEY, contactname varchar(100), designation varchar(50), mobile varchar(20),
+  email varchar(100), birthdate datetime, anniversarydate datetime);
+
+CREATE TABLE [STATE] (stateno int PRIMARY KEY, statename varchar(50), statecode varchar(10));
+
 CREATE TABLE [group] (gno int PRIMARY KEY, groupname varchar(100));
 
 CREATE TABLE party (pcode int PRIMARY KEY, pname varchar(100), address1 varchar(100), address2 varchar(100),
-  city varchar(50), state varchar(50), stdcode varchar(10), email varchar(100), debit money, credit money,
-  bname varchar(100), baccount varchar(50), opening money, odate datetime, accounttype int, ceregno varchar(50),
+  city varchar(50), state varchar(50), stdcode varchar(10), email varchar(100), debit money DEFAULT 0, credit money DEFAULT 0,
+  bname varchar(100), baccount varchar(50), opening money DEFAULT 0, odate datetime, accounttype int DEFAULT 0, ceregno varchar(50),
   [range] varchar(50), ecc varchar(50), transport varchar(100), cdate datetime, partydistrict varchar(50),
-  creditlimit money, creditdays int, msrno int, prefby varchar(50), less double, [status] varchar(20),
-  billingon varchar(20), contactperson varchar(100), billwisedetail bit, dropening money, cropening money,
+  creditlimit money DEFAULT 0, creditdays int DEFAULT 0, msrno int DEFAULT 0, prefby varchar(50), less double DEFAULT 0, [status] varchar(20),
+  billingon varchar(20), contactperson varchar(100), billwisedetail bit DEFAULT 0, dropening money DEFAULT 0, cropening money DEFAULT 0,
   phone1 varchar(30), phone2 varchar(30), phone3 varchar(30), pincode varchar(10), faxno varchar(30),
-  cstno varchar(50), bstno varchar(50), accountorder int, interestrate double, dlno varchar(50), billsforlock int,
-  PrintName varchar(100), LockingDays int, dlno2 varchar(50), address3 varchar(100), Supplier varchar(100),
-  Validupto1 datetime, Validupto2 datetime, FoodLicenceNo varchar(50), monthlygross money, sqlflag int, sqlite int,
+  cstno varchar(50), bstno varchar(50), accountorder int DEFAULT 0, interestrate double DEFAULT 0, dlno varchar(50), billsforlock int DEFAULT 0,
+  PrintName varchar(100), LockingDays int DEFAULT 0, dlno2 varchar(50), address3 varchar(100), Supplier varchar(100),
+  Validupto1 datetime, Validupto2 datetime, FoodLicenceNo varchar(50), monthlygross money DEFAULT 0, sqlflag int DEFAULT 0, sqlite int DEFAULT 0,
   dl1valid datetime, dl2valid datetime, refcode varchar(50), baccountNo varchar(50), bbranchName varchar(100),
   bbranchcode varchar(50), IFSCCODE varchar(20), statecode varchar(10), ImgPartyPath varchar(255),
   PLACEOFSUPPLY varchar(50), PLACEOFDELIVERY varchar(50), gstintype varchar(20), Aadhaarno varchar(20),
   pancardno varchar(20), partytype varchar(20), SEZTYPE varchar(20), UINNO varchar(30), FoodLicenseExpDate datetime,
-  PartyDistanceInKM double, TransModeNo varchar(20), Modoftransport varchar(20), Depreciation double,
-  prodRateYesNo bit, groupProdTaxYesNo bit, compNameYesNo bit, extraAdjYesNo bit, oprCreditLimitYesNo bit,
+  PartyDistanceInKM double DEFAULT 0, TransModeNo varchar(20), Modoftransport varchar(20), Depreciation double DEFAULT 0,
+  prodRateYesNo bit DEFAULT 0, groupProdTaxYesNo bit DEFAULT 0, compNameYesNo bit DEFAULT 0, extraAdjYesNo bit DEFAULT 0, oprCreditLimitYesNo bit DEFAULT 0,
   defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer varchar(50));
 
 CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100), saletax varchar(50));
@@ -39,6 +48,15 @@ CREATE TABLE saleplan ([name] varchar(50), disc1 int, disc2 int, disc3 int, disc
 
 -- Numbers held by entries in progress on other machines: sno is "[table]" and the number.
 CREATE TABLE xxx (sno varchar(50), [no] varchar(50), name varchar(50));
+
+CREATE TABLE sale (invno varchar(20) PRIMARY KEY, invdate datetime, pcode int DEFAULT 0, noitem int DEFAULT 0,
+  gross money DEFAULT 0, total money DEFAULT 0, prodwisetax money DEFAULT 0, prodwiseDISCOUNT money DEFAULT 0,
+  narration varchar(200), TEMPLATENAME varchar(50));
+
+CREATE TABLE saledetail (invno varchar(20), pno1 int DEFAULT 0, batchno varchar(50), productpos int DEFAULT 0,
+  quantity double DEFAULT 0, freequantity double DEFAULT 0, rate double DEFAULT 0, orgrate double DEFAULT 0,
+  discountper double DEFAULT 0, discount1 double DEFAULT 0, scheme varchar(50), taxper varchar(50),
+  amount money DEFAULT 0, netamount money DEFAULT 0);
 
 CREATE TABLE orderin (SNO int, [DATE] datetime, PCODE int, CALCULATIONON varchar(20), NOOFITEM int, TOTAL money,
   GROSS money, NARRATION varchar(200), REFNO varchar(50), PRODWISETAX money, ROUNDEDOFF money,

@@ -11,10 +11,11 @@ Friend NotInheritable Class CompanyFile
     Public ReadOnly Folder As String
     Public ReadOnly Path As String
 
-    Public Sub New()
+    Public Sub New(Optional file As String = Nothing)
         Folder = IO.Path.Combine(IO.Path.GetTempPath(), "lannoNo-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Folder)
-        Path = IO.Path.Combine(Folder, "company.accdb")
+        Path = If(file, IO.Path.Combine(Folder, "company.accdb"))
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Path))
         Execute(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pms-company.sql")))
     End Sub
 

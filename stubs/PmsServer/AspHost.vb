@@ -13,7 +13,8 @@ End Class
 Public NotInheritable Class AspHost
     Inherits MarshalByRefObject
 
-    Public Sub Configure(dataFolder As String, baseUrl As String)
+    Public Sub Configure(dataFolder As String, baseUrl As String, programFolder As String)
+        Store.ProgramFolder = programFolder
         Store.DataFolder = dataFolder
         Store.BaseUrl = baseUrl
     End Sub

@@ -113,4 +113,39 @@ Public Class PmsWebService
         Return If(count > 0, "OK", "NOT FOUND")
     End Function
 
+    ''' <summary>
+    ''' The connection string of the licence's remote database: an SQLite file of the data folder,
+    ''' made from pms-company.sql on the first request (the OleDb stand-in opens it as the
+    ''' Provider=SQLOLEDB connection).
+    ''' </summary>
+    <WebMethod>
+    Public Function GetLicenseWiseConnectionString(LicNo As String) As String
+        Dim safeName As String = String.Concat(If(LicNo, "").Where(Function(c) Char.IsLetterOrDigit(c) OrElse c = "-"c OrElse c = "_"c))
+        If safeName = "" Then Return ""
+        Dim folder As String = Path.Combine(Store.DataFolder, "remote")
+        Directory.CreateDirectory(folder)
+        Dim file As String = Path.Combine(folder, safeName & ".db")
+        If Not IO.File.Exists(file) Then
+            Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file), command = connection.CreateCommand()
+                connection.Open()
+                command.CommandText = IO.File.ReadAllText(Path.Combine(Store.ProgramFolder, "pms-company.sql"))
+                command.ExecuteNonQuery()
+            End Using
+        End If
+        Return "Data Source=" & file & ";Initial Catalog=" & safeName
+    End Function
+
+    ''' <summary>
+    ''' Parties created online for the registration whose code is above LastRecord, in table
+    ''' tblParty.
+    ''' </summary>
+    <WebMethod>
+    Public Function GetOnlineParty(RegNo As String, LastRecord As String) As DataSet
+        Dim parties As DataTable = Store.Query("SELECT * FROM tblParty WHERE regno=@p1 AND pcode>@p2 ORDER BY pcode", RegNo, Microsoft.VisualBasic.Val(LastRecord))
+        parties.TableName = "tblParty"
+        Dim result As New DataSet("OnlineParty")
+        result.Tables.Add(parties)
+        Return result
+    End Function
+
 End Class

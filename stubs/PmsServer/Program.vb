@@ -19,7 +19,7 @@ Module Program
         Dim site As String = PrepareSite(dataFolder)
         Store.Prepare(dataFolder)
         Dim host = CType(ApplicationHost.CreateApplicationHost(GetType(AspHost), "/", site), AspHost)
-        host.Configure(dataFolder, "http://127.0.0.1:" & port.ToString())
+        host.Configure(dataFolder, "http://127.0.0.1:" & port.ToString(), AppDomain.CurrentDomain.BaseDirectory)
 
         Dim listener As New HttpListener()
         listener.Prefixes.Add("http://127.0.0.1:" & port.ToString() & "/")

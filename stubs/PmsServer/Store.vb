@@ -6,6 +6,10 @@ Public NotInheritable Class Store
 
     Public Shared DataFolder As String
     Public Shared BaseUrl As String
+    ''' <summary>
+    ''' The folder of PmsServer.exe and the schema files beside it.
+    ''' </summary>
+    Public Shared ProgramFolder As String = AppDomain.CurrentDomain.BaseDirectory
 
     Private Sub New()
     End Sub
@@ -20,7 +24,7 @@ Public NotInheritable Class Store
         Using connection As New SqliteConnection("Data Source=" & DatabaseFile)
             connection.Open()
             Using command = connection.CreateCommand()
-                command.CommandText = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pmsserver.sql"))
+                command.CommandText = File.ReadAllText(Path.Combine(ProgramFolder, "pmsserver.sql"))
                 command.ExecuteNonQuery()
             End Using
         End Using
