@@ -12,7 +12,10 @@ if [ ${#need[@]} -gt 0 ]; then
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq "${need[@]}" >/dev/null
 fi
 dotnet build tests/lannoNo.Tests.vbproj -nologo -v q
-runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe | head -n 1)"
+# The runner is copied beside the tests, so the program's Application.StartupPath (the runner's
+# folder) is the test output folder and what the jobs write beside the exe stays there.
+cp -r "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/." tests/bin/Debug/net48/
+runner=tests/bin/Debug/net48/xunit.console.exe
 log="$(mktemp)"
 set +e
 MONO_IOMAP=all LANG=en_IN.UTF-8 xvfb-run -a mono "$runner" tests/bin/Debug/net48/lannoNo.Tests.dll -noshadow -parallel none 2>&1 | tee "$log"

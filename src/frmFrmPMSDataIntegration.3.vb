@@ -81,22 +81,28 @@ Partial Public Class frmFrmPMSDataIntegration
     End Function
 
     ''' <summary>
-    ''' Row filter of an incremental upload: the invoice numbers the user log holds for the table,
-    ''' " WHERE 1=0" when it holds none. recordCount receives their number.
+    ''' Row filter of an incremental upload: the records the user log holds for the table, each by
+    ''' the field it is kept in and its number; " WHERE 1=0" when it holds none. recordCount
+    ''' receives their number.
     ''' </summary>
     Friend Function asGetInvNoRecordFromUserLogTable(tableName As String, ByRef recordCount As Long) As String
         Dim logRows As New DataTable()
-        Using adapter As New OleDbDataAdapter("SELECT DISTINCT invno FROM userlog WHERE tablename=?", conStr)
+        Using adapter As New OleDbDataAdapter("SELECT DISTINCT fieldname, invno FROM userlog WHERE tablename=?", conStr)
             adapter.SelectCommand.Parameters.AddWithValue("@tablename", tableName)
             adapter.Fill(logRows)
         End Using
         recordCount = logRows.Rows.Count
         If recordCount = 0 Then Return " WHERE 1=0"
-        Dim numbers As New List(Of String)()
-        For Each logRow As DataRow In logRows.Rows
-            numbers.Add("'" & Convert.ToString(logRow("invno")).Replace("'", "''") & "'")
+        Dim conditions As New List(Of String)()
+        For Each fieldName As String In logRows.Rows.Cast(Of DataRow)().Select(Function(r) Convert.ToString(r("fieldname"))).Distinct()
+            Dim numbers As New List(Of String)()
+            For Each logRow As DataRow In logRows.Select("fieldname='" & fieldName.Replace("'", "''") & "'")
+                Dim number As String = Convert.ToString(logRow("invno"))
+                numbers.Add(If(IsNumeric(number), number, "'" & number.Replace("'", "''") & "'"))
+            Next
+            conditions.Add("[" & fieldName & "] IN (" & String.Join(",", numbers.ToArray()) & ")")
         Next
-        Return " WHERE [invno] IN (" & String.Join(",", numbers.ToArray()) & ")"
+        Return " WHERE " & String.Join(" OR ", conditions.ToArray())
     End Function
 
     ''' <summary>

@@ -482,7 +482,7 @@ Partial Public Class frmFrmPMSDataIntegration
         Return lastResponse
     End Function
 
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 

@@ -5,7 +5,8 @@
 -- Text(n) varchar(n), Memo text, AutoNumber integer primary key autoincrement.
 -- Make a file with:  sqlite3 company.accdb < stubs/pms-company.sql
 
-CREATE TABLE company (name varchar(100), phone1 varchar(30), sectorname varchar(100));
+CREATE TABLE company (name varchar(100), phone1 varchar(30), sectorname varchar(100), Bakn1QrCodeImage varchar(255),
+  Bakn2QrCodeImage varchar(255));
 
 CREATE TABLE PartyCreditdetail (pcode int, billtype varchar(20), creditlimit money DEFAULT 0, creditdays int DEFAULT 0);
 
@@ -36,7 +37,15 @@ CREATE TABLE party (pcode int PRIMARY KEY, pname varchar(100), address1 varchar(
   prodRateYesNo bit DEFAULT 0, groupProdTaxYesNo bit DEFAULT 0, compNameYesNo bit DEFAULT 0, extraAdjYesNo bit DEFAULT 0, oprCreditLimitYesNo bit DEFAULT 0,
   defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer varchar(50));
 
-CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100), saletax varchar(50));
+CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100), saletax varchar(50), ImgProductPath varchar(255));
+
+CREATE TABLE Eproduct (Sno int PRIMARY KEY, pno1 int DEFAULT 0, ProdImage1 varchar(255), ProdImage2 varchar(255),
+  ProdImage3 varchar(255), ProdImage4 varchar(255));
+
+CREATE TABLE ProdLevel1 (sno int PRIMARY KEY, sname varchar(100), leveldesc varchar(100), imgpath varchar(255));
+CREATE TABLE ProdLevel2 (sno int PRIMARY KEY, sname varchar(100), leveldesc varchar(100), imgpath varchar(255));
+CREATE TABLE ProdLevel3 (sno int PRIMARY KEY, sname varchar(100), leveldesc varchar(100), imgpath varchar(255));
+CREATE TABLE ProdLevel4 (sno int PRIMARY KEY, sname varchar(100), leveldesc varchar(100), imgpath varchar(255));
 
 CREATE TABLE stock (pno1 int, pno2 int, batchno varchar(50), ExpDate datetime, entdate datetime, Quantity double,
   SaleRate double, NetRate double);
@@ -78,5 +87,10 @@ CREATE TABLE AppUser (Code integer PRIMARY KEY AUTOINCREMENT, UserID varchar(50)
 
 CREATE TABLE webRelatedParameter (FIELDNAME1 varchar(100), FIELDVALUE1 double, FiledValue2 varchar(255),
   FiledUsedName varchar(255), FIELDVALUE3 text, Description varchar(255));
+
+-- Records changed since the last e-commerce upload: per table the field a record is kept by and its
+-- number, and the product codes.
+CREATE TABLE userlog (tablename varchar(50), fieldname varchar(50), invno varchar(50));
+CREATE TABLE userlogproduct (pno1 int);
 
 CREATE TABLE parameter2 (FIELDNAME1 varchar(100), FIELDVALUE1 double, FILEDVALUE2 varchar(255));

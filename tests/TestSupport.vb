@@ -2,8 +2,8 @@ Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 ''' <summary>
-''' A company file made from stubs/pms-company.sql in a folder of its own, seeded and read with
-''' SQLite directly.
+''' A company file made from stubs/pms-company.sql (unless the file named exists already) in a folder
+''' of its own, seeded and read with SQLite directly.
 ''' </summary>
 Friend NotInheritable Class CompanyFile
     Implements IDisposable
@@ -16,7 +16,7 @@ Friend NotInheritable Class CompanyFile
         IO.Directory.CreateDirectory(Folder)
         Path = If(file, IO.Path.Combine(Folder, "company.accdb"))
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Path))
-        Execute(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pms-company.sql")))
+        If Not IO.File.Exists(Path) Then Execute(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pms-company.sql")))
     End Sub
 
     Public ReadOnly Property ConnectionString As String

@@ -5,9 +5,19 @@ Namespace My
         ''' <summary>
         ''' Reads the command line the desktop suite starts the program with and returns the form
         ''' to run: "&lt;company connection string&gt;" &lt;registration no&gt; opens the main
-        ''' window, after both values are put into MailModule.
+        ''' window, after both values are put into MailModule; the helper runs of the desktop suite
+        ''' start with a /mode argument (README.md lists them).
         ''' </summary>
         Friend Shared Function CreateStartForm(ByVal args As IList(Of String)) As Form
+            Dim mode As String = If(args.Count > 0 AndAlso args(0).StartsWith("/"), args(0).ToLowerInvariant(), "")
+            If mode = "/upload" Then
+                MailModule.ConnectionString = args(1)
+                MailModule.RegistrationNo = args(2)
+                Dim upload As New frmFrmPMSDataIntegration() With {.AutomatedUpload = True}
+                upload.lblConstr.Text = args(1)
+                upload.lblRegNo.Text = args(2)
+                Return upload
+            End If
             If args.Count > 0 Then MailModule.ConnectionString = args(0)
             If args.Count > 1 Then MailModule.RegistrationNo = args(1)
             Return New frmUploadDownloadMain()

@@ -4,7 +4,7 @@ Imports System.Web.Services
 
 <WebService(Namespace:="http://tempuri.org/")>
 <WebServiceBinding(ConformsTo:=WsiProfiles.BasicProfile1_1)>
-Public Class PmsWebService
+Partial Public Class PmsWebService
     Inherits WebService
 
     ''' <summary>

@@ -37,3 +37,5 @@ CREATE TABLE tblParty (regno varchar(50), pcode int, pname varchar(100), address
   PartyDistanceInKM double DEFAULT 0, TransModeNo varchar(20), Modoftransport varchar(20), Depreciation double DEFAULT 0,
   prodRateYesNo bit DEFAULT 0, groupProdTaxYesNo bit DEFAULT 0, compNameYesNo bit DEFAULT 0, extraAdjYesNo bit DEFAULT 0, oprCreditLimitYesNo bit DEFAULT 0,
   defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer varchar(50));
+-- The tables the e-commerce upload sends, with their key fields (comma separated).
+CREATE TABLE EcommTableList (TableName varchar(50), UniqueFields varchar(200));
