@@ -15,10 +15,11 @@ dotnet build tests/lannoNo.Tests.vbproj -nologo -v q
 # The runner is copied beside the tests, so the program's Application.StartupPath (the runner's
 # folder) is the test output folder and what the jobs write beside the exe stays there.
 cp -r "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/." tests/bin/Debug/net48/
+cp tests/app.config tests/bin/Debug/net48/xunit.console.exe.config
 runner=tests/bin/Debug/net48/xunit.console.exe
 log="$(mktemp)"
 set +e
-MONO_IOMAP=all LANG=en_IN.UTF-8 xvfb-run -a mono "$runner" tests/bin/Debug/net48/lannoNo.Tests.dll -noshadow -parallel none 2>&1 | tee "$log"
+MONO_IOMAP=all LANG=en_IN.UTF-8 xvfb-run -a mono "$runner" tests/bin/Debug/net48/lannoNo.Tests.dll -noshadow -noappdomain -parallel none 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
 set -e
 summary="$(grep -E 'Total: [0-9]+' "$log" | tail -n 1)"

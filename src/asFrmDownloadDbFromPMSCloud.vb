@@ -94,6 +94,7 @@ Public Class asFrmDownloadDbFromPMSCloud
                 dg2.Rows(ii).Cells(5).Value = My.Resources.temp1
                 dg2.Rows(ii).Cells(6).Value = "In Que...."
                 totIgn += 1
+                totAccepted += 1
             End If
             dg2.Rows(ii).Selected = False
         Next

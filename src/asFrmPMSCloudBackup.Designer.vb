@@ -122,7 +122,7 @@ Partial Class asFrmPMSCloudBackup
         '
         'Column1
         '
-        Me.Column1.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Column1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Column1.Frozen = True
         Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"

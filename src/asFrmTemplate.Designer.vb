@@ -408,7 +408,7 @@ Partial Class asFrmTemplate
         '
         'Column2
         '
-        Me.Column2.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Column2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Column2.Frozen = True
         Me.Column2.HeaderText = ""
         Me.Column2.Name = "Column2"

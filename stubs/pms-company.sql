@@ -5,7 +5,7 @@
 -- Text(n) varchar(n), Memo text, AutoNumber integer primary key autoincrement.
 -- Make a file with:  sqlite3 company.accdb < stubs/pms-company.sql
 
-CREATE TABLE company (name varchar(100), phone1 varchar(30), sectorname varchar(100), Bakn1QrCodeImage varchar(255),
+CREATE TABLE company (name varchar(100), phone1 varchar(30), sectorname varchar(100), licno varchar(50), Bakn1QrCodeImage varchar(255),
   Bakn2QrCodeImage varchar(255));
 
 CREATE TABLE PartyCreditdetail (pcode int, billtype varchar(20), creditlimit money DEFAULT 0, creditdays int DEFAULT 0);
@@ -16,6 +16,9 @@ CREATE TABLE partydetail (pcode int PRIMARY KEY, contactname varchar(100), desig
   email varchar(100), birthdate datetime, anniversarydate datetime);
 
 CREATE TABLE [STATE] (stateno int PRIMARY KEY, statename varchar(50), statecode varchar(10));
+
+-- The master file (pms.accdb) lists the company files: datafile is "\" and the file name without .accdb.
+CREATE TABLE master (companyno int, datafile varchar(255));
 
 CREATE TABLE [group] (gno int PRIMARY KEY, groupname varchar(100));
 

@@ -146,6 +146,9 @@ Friend NotInheritable Class StandInServer
         For Each name In New String() {"lannoNo_pmsservice_pmsWebService", "lannoNo_PmsAppServices_pmsWebService"}
             lannoNo.My.MySettings.Default(name) = Url
         Next
+        ' As the program is run with http_proxy: the WCF endpoint of app.config and the plain
+        ' downloads of hard-coded hosts reach the stand-in through it.
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & Port.ToString())
     End Sub
 
     Public ReadOnly Property Url As String
@@ -187,6 +190,7 @@ Friend NotInheritable Class StandInServer
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Net.WebRequest.DefaultWebProxy = Nothing
         Try
             If Not _process.HasExited Then _process.Kill()
             _process.WaitForExit(5000)

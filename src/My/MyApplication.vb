@@ -18,6 +18,14 @@ Namespace My
                 upload.lblRegNo.Text = args(2)
                 Return upload
             End If
+            If mode = "/backup" Then
+                Dim backup As New asFrmPMSCloudBackup()
+                backup.lblRegNo.Text = args(1)
+                backup.lblPassword.Text = If(args.Count > 2, args(2), "")
+                backup.lblMasterFileDB.Text = If(args.Count > 3, args(3), "")
+                Return backup
+            End If
+            If mode = "/restore" Then Return New asFrmDownloadDbFromPMSCloud()
             If args.Count > 0 Then MailModule.ConnectionString = args(0)
             If args.Count > 1 Then MailModule.RegistrationNo = args(1)
             Return New frmUploadDownloadMain()

@@ -3,7 +3,8 @@
 ' http://127.0.0.1:<port>/pmswebservice.asmx (SOAP 1.1, document/literal, namespace
 ' http://tempuri.org/), keeping its data in <data folder>/pmsserver.db (SQLite) and
 ' <data folder>/files. A GET with an absolute URI (a client whose http_proxy points here) is
-' answered from the files folder: <files>/<host>/<path>. Licence verdicts always refuse.
+' answered from the files folder: <files>/<host>/<path>; any other request is a service call,
+' whatever host it names. Licence verdicts always refuse.
 Imports System.Net
 Imports System.Web.Hosting
 
@@ -22,7 +23,8 @@ Module Program
         host.Configure(dataFolder, "http://127.0.0.1:" & port.ToString(), AppDomain.CurrentDomain.BaseDirectory)
 
         Dim listener As New HttpListener()
-        listener.Prefixes.Add("http://127.0.0.1:" & port.ToString() & "/")
+        ' Any host: a request sent through the stand-in as web proxy names the host it was meant for.
+        listener.Prefixes.Add("http://*:" & port.ToString() & "/")
         listener.Start()
         Console.WriteLine("PmsServer listening on http://127.0.0.1:" & port.ToString() & "/pmswebservice.asmx")
         While True
@@ -52,7 +54,7 @@ Module Program
                 request.InputStream.CopyTo(buffer)
                 body = buffer.ToArray()
             End Using
-            If request.RawUrl.StartsWith("http://", StringComparison.OrdinalIgnoreCase) AndAlso Not request.Url.IsLoopback Then
+            If request.HttpMethod = "GET" AndAlso request.RawUrl.StartsWith("http://", StringComparison.OrdinalIgnoreCase) AndAlso Not request.Url.IsLoopback Then
                 ServeFile(context, dataFolder, New Uri(request.RawUrl))
                 Return
             End If

@@ -39,3 +39,5 @@ CREATE TABLE tblParty (regno varchar(50), pcode int, pname varchar(100), address
   defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer varchar(50));
 -- The tables the e-commerce upload sends, with their key fields (comma separated).
 CREATE TABLE EcommTableList (TableName varchar(50), UniqueFields varchar(200));
+-- Cloud drive space (MB) allotted to a registration.
+CREATE TABLE CloudAllotment (regno varchar(50) PRIMARY KEY, allottedmb int);
