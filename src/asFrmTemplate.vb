@@ -281,7 +281,7 @@ L0:
         e.Cancel = True
     End Sub
 
-    Private Sub dg3_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub dg3_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dg3.EditingControlShowing
         On Error Resume Next
         Dim asCellIndex As Integer = Me.dg3.CurrentCell.ColumnIndex
         If asCellIndex > 5 And asCellIndex < 10 Then

@@ -47,15 +47,26 @@ Public Class frmBillSettingSync
             MessageBox.Show("Internet not access,Please check your internet connection.")
             Exit Sub
         End If
+        dmDownloadBillSet()
+    End Sub
+
+    ''' <summary>
+    ''' Brings the bill set: the service's zip (common, or of the licence) is saved and unzipped by
+    ''' dmDownloadXMLFileToWnd, then the download of the same file lists its new settings when it
+    ''' finishes.
+    ''' </summary>
+    Friend Sub dmDownloadBillSet()
         If wc.IsBusy Then Exit Sub
         Dim xmlFileNm As String = ""
         Try
             If rdCommon.Checked = True Then 'common
+                If dmDownloadXMLFileToWnd(objWeb.dmDownloadBillSettingPmsw()) = "OK" Then xmlFileNm = "pmsBillSet.zip"
             Else 'personal
                 If String.IsNullOrEmpty(Me.lblLicno.Text) Then
                     MessageBox.Show("Lic. no must be need,Please contact PMS support center.")
                     Exit Sub
                 End If
+                If dmDownloadXMLFileToWnd(objWeb.dmAutoDownloadXmlFileToWnd(Me.lblLicno.Text)) = "OK" Then xmlFileNm = "pmsBillSet.zip"
             End If
             If xmlFileNm = "" Then
                 lblError.Visible = True
@@ -258,6 +269,7 @@ salir:
             End Try
         End If
         pthToZipFl = Nothing
+        zipFl.Dispose()
         zipFl = Nothing
         entryFl = Nothing
         fldNm = Nothing

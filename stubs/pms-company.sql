@@ -40,7 +40,8 @@ CREATE TABLE party (pcode int PRIMARY KEY, pname varchar(100), address1 varchar(
   prodRateYesNo bit DEFAULT 0, groupProdTaxYesNo bit DEFAULT 0, compNameYesNo bit DEFAULT 0, extraAdjYesNo bit DEFAULT 0, oprCreditLimitYesNo bit DEFAULT 0,
   defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer varchar(50));
 
-CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100), saletax varchar(50), ImgProductPath varchar(255));
+CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100), pack1 varchar(20), pack2 varchar(20), saletax varchar(50),
+  ImgProductPath varchar(255));
 
 CREATE TABLE Eproduct (Sno int PRIMARY KEY, pno1 int DEFAULT 0, ProdImage1 varchar(255), ProdImage2 varchar(255),
   ProdImage3 varchar(255), ProdImage4 varchar(255));
@@ -63,7 +64,10 @@ CREATE TABLE xxx (sno varchar(50), [no] varchar(50), name varchar(50));
 
 CREATE TABLE sale (invno varchar(20) PRIMARY KEY, invdate datetime, pcode int DEFAULT 0, noitem int DEFAULT 0,
   gross money DEFAULT 0, total money DEFAULT 0, prodwisetax money DEFAULT 0, prodwiseDISCOUNT money DEFAULT 0,
-  narration varchar(200), TEMPLATENAME varchar(50));
+  narration varchar(200), INVOICETYPE int DEFAULT 0, TEMPLATENAME varchar(50));
+
+CREATE TABLE transferout (invno varchar(20) PRIMARY KEY, invdate datetime, pcode int DEFAULT 0, TEMPLATENAME varchar(50));
+CREATE TABLE transferoutdetail (invno varchar(20), pno1 int DEFAULT 0, quantity double DEFAULT 0);
 
 CREATE TABLE saledetail (invno varchar(20), pno1 int DEFAULT 0, batchno varchar(50), productpos int DEFAULT 0,
   quantity double DEFAULT 0, freequantity double DEFAULT 0, rate double DEFAULT 0, orgrate double DEFAULT 0,
@@ -95,5 +99,10 @@ CREATE TABLE webRelatedParameter (FIELDNAME1 varchar(100), FIELDVALUE1 double, F
 -- number, and the product codes.
 CREATE TABLE userlog (tablename varchar(50), fieldname varchar(50), invno varchar(50));
 CREATE TABLE userlogproduct (pno1 int);
+
+-- Bill settings (the same tables in a bill-set file, gstbillset.accdb): one record per recordname.
+CREATE TABLE distributionparameter (recordname varchar(100), billtype varchar(50), [E&OE] varchar(100),
+  papersize varchar(20), copies int DEFAULT 1);
+CREATE TABLE distributionpara (recordname varchar(100), fieldname varchar(100), fieldvalue varchar(255));
 
 CREATE TABLE parameter2 (FIELDNAME1 varchar(100), FIELDVALUE1 double, FILEDVALUE2 varchar(255));

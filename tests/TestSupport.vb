@@ -96,10 +96,12 @@ End Class
 
 Friend Module FormDriver
     ''' <summary>
-    ''' Runs a private handler of a form, as the control's event would.
+    ''' Runs a private handler (or a private step without parameters) of a form, as the control's
+    ''' event would.
     ''' </summary>
     Public Sub Raise(target As Object, handlerName As String, e As EventArgs)
-        target.GetType().GetMethod(handlerName, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public).Invoke(target, New Object() {target, e})
+        Dim handler = target.GetType().GetMethod(handlerName, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Public)
+        handler.Invoke(target, If(handler.GetParameters().Length = 0, New Object() {}, New Object() {target, e}))
     End Sub
 
     Public Sub Pump(Optional milliseconds As Integer = 100)

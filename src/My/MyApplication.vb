@@ -26,6 +26,20 @@ Namespace My
                 Return backup
             End If
             If mode = "/restore" Then Return New asFrmDownloadDbFromPMSCloud()
+            If mode = "/billsetting" Then
+                Dim billSetting As New frmBillSettingSync()
+                billSetting.lblPmsCon.Text = args(1)
+                billSetting.lblBillCon.Text = args(2)
+                billSetting.lblLicno.Text = If(args.Count > 3, args(3), "")
+                Return billSetting
+            End If
+            If mode = "/template" Then
+                Dim template As New asFrmTemplate()
+                template.lblConnectionString.Text = args(1)
+                template.lblPartyCode.Text = args(2)
+                template.lblPartyName.Text = If(args.Count > 3, args(3), "")
+                Return template
+            End If
             If args.Count > 0 Then MailModule.ConnectionString = args(0)
             If args.Count > 1 Then MailModule.RegistrationNo = args(1)
             Return New frmUploadDownloadMain()
