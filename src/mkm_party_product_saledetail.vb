@@ -98,9 +98,9 @@ Public Class mkm_party_product_saledetail
 
             tmpStr = "asGetMissginInvList"
             tmpStr += vbNewLine & Now.ToString & " Query Making"
-            ' The query has no ORDER BY, so the walk below depends on the order rows come back in,
-            ' and on the view's sort once that is set.
-            cmd = "select  invno, invdate, seriesname, csno   from sale "
+            ' Rows come newest first, so csno runs downward within a series, as the walk below
+            ' needs; once the view's sort is set, later series follow that sort instead.
+            cmd = "select  invno, invdate, seriesname, csno   from sale order by invdate desc, csno desc"
             tmpStr += vbNewLine & Now.ToString & " DB Opening"
 
             cn.ConnectionString = conStr

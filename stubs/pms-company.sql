@@ -40,7 +40,8 @@ CREATE TABLE party (pcode int PRIMARY KEY, pname varchar(100), address1 varchar(
   prodRateYesNo bit DEFAULT 0, groupProdTaxYesNo bit DEFAULT 0, compNameYesNo bit DEFAULT 0, extraAdjYesNo bit DEFAULT 0, oprCreditLimitYesNo bit DEFAULT 0,
   defaultcashcredit varchar(10), TransID varchar(30), StaffPerson varchar(50), EcomCustomer varchar(50));
 
-CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100), pack1 varchar(20), pack2 varchar(20), saletax varchar(50),
+CREATE TABLE product (pno1 int PRIMARY KEY, pname varchar(100), pack1 varchar(20), pack2 varchar(20), company int DEFAULT 0,
+  groupname varchar(100), saletax varchar(50),
   ImgProductPath varchar(255));
 
 CREATE TABLE Eproduct (Sno int PRIMARY KEY, pno1 int DEFAULT 0, ProdImage1 varchar(255), ProdImage2 varchar(255),
@@ -62,7 +63,8 @@ CREATE TABLE saleplan ([name] varchar(50), disc1 int, disc2 int, disc3 int, disc
 -- Numbers held by entries in progress on other machines: sno is "[table]" and the number.
 CREATE TABLE xxx (sno varchar(50), [no] varchar(50), name varchar(50));
 
-CREATE TABLE sale (invno varchar(20) PRIMARY KEY, invdate datetime, pcode int DEFAULT 0, noitem int DEFAULT 0,
+CREATE TABLE sale (invno varchar(20) PRIMARY KEY, invdate datetime, seriesname varchar(10), csno int DEFAULT 0,
+  pcode int DEFAULT 0, noitem int DEFAULT 0,
   gross money DEFAULT 0, total money DEFAULT 0, prodwisetax money DEFAULT 0, prodwiseDISCOUNT money DEFAULT 0,
   narration varchar(200), INVOICETYPE int DEFAULT 0, TEMPLATENAME varchar(50));
 
@@ -104,5 +106,32 @@ CREATE TABLE userlogproduct (pno1 int);
 CREATE TABLE distributionparameter (recordname varchar(100), billtype varchar(50), [E&OE] varchar(100),
   papersize varchar(20), copies int DEFAULT 1);
 CREATE TABLE distributionpara (recordname varchar(100), fieldname varchar(100), fieldvalue varchar(255));
+
+-- SMS texts of the suite's messages.
+CREATE TABLE mailsmssetting (SMSTYPE varchar(20), SMSFORMNAME varchar(100), SMSSENTOPTION int DEFAULT 0, smsmessagetext text);
+CREATE TABLE smsmessagetextsetting (type varchar(20), transactions varchar(100), p_type int DEFAULT 0);
+
+-- Loyalty: schemes and cards (beside the sales), and points earned and redeemed per invoice.
+CREATE TABLE loyaltysetting (sno int PRIMARY KEY, SDate datetime, ActiveFromDate datetime, ActiveToDate datetime,
+  CardTypeNo int DEFAULT 0, SchemeName varchar(100), ApplyOn varchar(20), MinBillAmtPointGen double DEFAULT 0,
+  AllowDiscProdPointGen bit DEFAULT 0, RedeemPointFromDate datetime, RedeemPointToDate datetime,
+  MinBillAmtPointRedeem double DEFAULT 0, PointPercentUse double DEFAULT 0, AllowDiscProdPointRedeem bit DEFAULT 0,
+  IncludeInInvoice bit DEFAULT 0, RedeemOnSelfGroup bit DEFAULT 0, RedeemOnSelfCompany bit DEFAULT 0,
+  fdate datetime, tdate datetime);
+CREATE TABLE LoyaltySettingGroupProdComp (sno int, gno int DEFAULT 0, compno int DEFAULT 0, pno1 int DEFAULT 0);
+CREATE TABLE LoyaltySettingItemDetails (sno int, Pno1 int DEFAULT 0, Gno int DEFAULT 0, compno int DEFAULT 0,
+  AmountSlab double DEFAULT 0, PointPerSlab double DEFAULT 0, RsValuePerPoint double DEFAULT 0);
+CREATE TABLE LoyaltyCardType (CardTypeNo int PRIMARY KEY, CardTypeName varchar(50), LoylityAc int DEFAULT 0, CValidDate datetime);
+CREATE TABLE LoyaltyParty (pcode int, CardType int DEFAULT 0, CardNo int DEFAULT 0, CardNoText varchar(50),
+  CardNoSeries varchar(20), CvalidDate datetime);
+CREATE TABLE LoyaltyPending (invno varchar(20), entryName varchar(20), invType int DEFAULT 0, curStatus int DEFAULT 0);
+CREATE TABLE LoyaltySaleDetail (INVNO varchar(20), PCODE int DEFAULT 0, AMOUNT double DEFAULT 0, APPLYON int DEFAULT 0,
+  pno1 int DEFAULT 0, gno int DEFAULT 0, compcode int DEFAULT 0, totalpoint double DEFAULT 0,
+  totalpointvalue double DEFAULT 0, pointtaken double DEFAULT 0, pointtakenvalue double DEFAULT 0,
+  RedeemValidFrom datetime, RedeemValidTo datetime, schemeNo int DEFAULT 0);
+CREATE TABLE LoyaltyRedeem (InvNo varchar(20), SourceInvNo varchar(20), Pno1 int DEFAULT 0, Gno int DEFAULT 0,
+  CompCode int DEFAULT 0, AvailablePoints double DEFAULT 0, RedeemablePoints double DEFAULT 0,
+  RatePerPoint double DEFAULT 0, PointTaken double DEFAULT 0, PointTakenAmount double DEFAULT 0,
+  SchemeNo int DEFAULT 0, ProductPos int DEFAULT 0);
 
 CREATE TABLE parameter2 (FIELDNAME1 varchar(100), FIELDVALUE1 double, FILEDVALUE2 varchar(255));

@@ -3,6 +3,43 @@ Namespace My
     Partial Friend Class MyApplication
 
         ''' <summary>
+        ''' The helper runs that open no window run here and end the program with their result
+        ''' as its exit code.
+        ''' </summary>
+        Private Sub MyApplication_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
+            Dim exitCode As Integer
+            If RunHelper(e.CommandLine, exitCode) Then
+                Environment.ExitCode = exitCode
+                e.Cancel = True
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Runs the helper run the command line names, if it is one that opens no window; False
+        ''' for every other command line.
+        ''' </summary>
+        Friend Shared Function RunHelper(ByVal args As IList(Of String), ByRef exitCode As Integer) As Boolean
+            Dim mode As String = If(args.Count > 0 AndAlso args(0).StartsWith("/"), args(0).ToLowerInvariant(), "")
+            Select Case mode
+                Case "/billoncloud"
+                    exitCode = mdlBillsOnCloud.BillOnCloudWithSMS(args(1), args(2), args(3), args(4), args(5), args(6))
+                Case "/loyalty"
+                    mdlLoyalty.asCreateLoyalty(args(1), args(2), args(3), "", "")
+                Case "/loyaltyredeem"
+                    mdlLoyalty.asInsertUpdateLoyalty(args(1), args(2))
+                Case "/loyaltyreverse"
+                    mdlLoyalty.asDeleteUpdateLoyalty(args(1), args(2))
+                Case "/loyaltyqueue"
+                    mdlLoyalty.asDeleteUpdateLoyalty(args(1), args(2), CInt(args(3)))
+                Case "/missinginv"
+                    Call New mkm_party_product_saledetail().asGetMissingInvList(args(1), args(2))
+                Case Else
+                    Return False
+            End Select
+            Return True
+        End Function
+
+        ''' <summary>
         ''' Reads the command line the desktop suite starts the program with and returns the form
         ''' to run: "&lt;company connection string&gt;" &lt;registration no&gt; opens the main
         ''' window, after both values are put into MailModule; the helper runs of the desktop suite
