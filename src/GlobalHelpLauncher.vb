@@ -197,6 +197,9 @@ Module GlobalHelpLauncher
 
         Do While currentControl IsNot Nothing
             parents.Push(currentControl)
+            ' A screen shown inside the main window's panel is still its own form, so the walk
+            ' stops there.
+            If TypeOf currentControl Is Form Then Exit Do
             currentControl = currentControl.Parent
         Loop
 

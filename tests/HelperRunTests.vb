@@ -128,4 +128,17 @@ Public Class HelperRunTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RepairLinksShowsItsResultAndRefusesAMissingFileOrAnUnsafeTableName()
+        Using company As New CompanyFile(), boxes As New MessageBoxes()
+            ' DAO is a COM component of the Access engine, which this machine lacks.
+            Run("/repairlinks", company.ConnectionString)
+            Assert.Equal("Complete PMSUR link recovery failed: Unmanaged activation is not supported", boxes.Last)
+            Run("/repairlinks", company.ConnectionString, "App User")
+            Assert.Equal("The linked-table name is not valid.", boxes.Last)
+            Run("/repairlinks", "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & company.Folder & "/none.accdb", "AppUser")
+            Assert.Equal("The PMS database file was not found: " & company.Folder & "/none.accdb", boxes.Last)
+        End Using
+    End Sub
+
 End Class

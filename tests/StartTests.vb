@@ -16,4 +16,26 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub F1InAFieldOfAScreenInTheMainWindowOpensTheHelpOfThatFormAndField()
+        Using company As New CompanyFile()
+            Dim main = DirectCast(Global.lannoNo.My.MyApplication.CreateStartForm(New String() {company.ConnectionString, "REG01"}), lannoNo.frmUploadDownloadMain)
+            Try
+                main.Show()
+                FormDriver.Raise(main, "lblControlPanel_Click", EventArgs.Empty)
+                Dim panel = DirectCast(main.pnlContainer.Controls(0), lannoNo.frmControlPanel)
+                Dim log = IO.Path.Combine(Application.StartupPath, "OPERATION", "errorlog", "GlobalErrorLog.txt")
+                IO.File.Delete(log)
+
+                ' The message loop hands each message to the filters the start registered.
+                Dim filters = DirectCast(GetType(Application).GetField("message_filters", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), ArrayList)
+                Dim f1 = Message.Create(panel.TextBoxBatchHeader.Handle, &H100, New IntPtr(Keys.F1), IntPtr.Zero)
+                Assert.True(filters.OfType(Of lannoNo.GlobalHelpMessageFilter)().Single().PreFilterMessage(f1))
+                Assert.Contains("Help URL : http://127.0.0.1:18731/help/frmcontrolpanel/panel1/panel4/textboxbatchheader/", IO.File.ReadAllText(log))
+            Finally
+                main.Dispose()
+            End Try
+        End Using
+    End Sub
+
 End Class

@@ -33,6 +33,11 @@ Namespace My
                     mdlLoyalty.asDeleteUpdateLoyalty(args(1), args(2), CInt(args(3)))
                 Case "/missinginv"
                     Call New mkm_party_product_saledetail().asGetMissingInvList(args(1), args(2))
+                Case "/repairlinks"
+                    Dim result As EcommerceAccessLinkRecoveryResult = If(args.Count > 2,
+                        EcommerceAccessLinkRecovery.TryRepairPmsUrTableLink(args(1), args(2)),
+                        EcommerceAccessLinkRecovery.TryRepairAllPmsUrTableLinks(args(1)))
+                    MsgBox(result.Details)
                 Case Else
                     Return False
             End Select
@@ -46,6 +51,13 @@ Namespace My
         ''' start with a /mode argument (README.md lists them).
         ''' </summary>
         Friend Shared Function CreateStartForm(ByVal args As IList(Of String)) As Form
+            ' F1 help on every screen. Initialize registers its message filter before it sets the
+            ' low-level keyboard hook, so a missing hook (no user32 under Mono) leaves F1 working.
+            Try
+                GlobalHelpLauncher.Initialize()
+            Catch ex As Exception
+                GlobalErrorHandler.LogMessage("F1 help start failed: " & ex.Message, "CreateStartForm", "MyApplication.vb")
+            End Try
             Dim mode As String = If(args.Count > 0 AndAlso args(0).StartsWith("/"), args(0).ToLowerInvariant(), "")
             If mode = "/upload" Then
                 MailModule.ConnectionString = args(1)
