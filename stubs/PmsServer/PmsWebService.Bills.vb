@@ -19,10 +19,7 @@ Partial Public Class PmsWebService
     Public Function asUploadBillsOnCloud(asFileNameToUpload As String, <System.Xml.Serialization.XmlElement(DataType:="base64Binary")> buffer As Byte(), Offset As Long) As String
         Dim folder As String = Path.Combine(Store.FilesFolder, "bills.example", "pmsbills")
         Directory.CreateDirectory(folder)
-        Using stream As New FileStream(Path.Combine(folder, SafeName(asFileNameToUpload)), If(Offset = 0, FileMode.Create, FileMode.OpenOrCreate), FileAccess.Write)
-            stream.Position = Offset
-            stream.Write(buffer, 0, buffer.Length)
-        End Using
+        WriteAt(Path.Combine(folder, SafeName(asFileNameToUpload)), buffer, Offset)
         Return "OK"
     End Function
 

@@ -31,10 +31,7 @@ Partial Public Class PmsWebService
     Public Function asUploadPartialFileOnPMSCLOUD(asFileName As String, <System.Xml.Serialization.XmlElement(DataType:="base64Binary")> buffer As Byte(), Offset As Long, asRegNo As String) As String
         Dim folder As String = Path.Combine(CloudFolder(), SafeName(asRegNo))
         Directory.CreateDirectory(folder)
-        Using stream As New FileStream(Path.Combine(folder, SafeName(asFileName)), If(Offset = 0, FileMode.Create, FileMode.OpenOrCreate), FileAccess.Write)
-            stream.Position = Offset
-            stream.Write(buffer, 0, buffer.Length)
-        End Using
+        WriteAt(Path.Combine(folder, SafeName(asFileName)), buffer, Offset)
         Return "OK"
     End Function
 

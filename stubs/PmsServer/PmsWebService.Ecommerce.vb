@@ -345,14 +345,21 @@ Partial Public Class PmsWebService
 
     Private Shared Function WriteChunk(file As String, buffer As Byte(), offset As Long, totalLength As Long, sha256 As String) As String
         If buffer Is Nothing OrElse offset < 0 OrElse offset + buffer.Length > totalLength Then Return "FAILED|VALIDATION|The chunk does not fit the file."
-        Using stream As New FileStream(file, If(offset = 0, FileMode.Create, FileMode.OpenOrCreate), FileAccess.Write)
-            stream.Position = offset
-            stream.Write(buffer, 0, buffer.Length)
-        End Using
+        WriteAt(file, buffer, offset)
         If offset + buffer.Length < totalLength Then Return "OK|PARTIAL"
         If Not String.Equals(Sha256Hex(IO.File.ReadAllBytes(file)), sha256, StringComparison.OrdinalIgnoreCase) Then Return "FAILED|VALIDATION|The file hash does not match."
         Return "OK|COMPLETE"
     End Function
+
+    ''' <summary>
+    ''' Writes one chunk of an upload at its offset; the first chunk starts the file anew.
+    ''' </summary>
+    Private Shared Sub WriteAt(file As String, buffer As Byte(), offset As Long)
+        Using stream As New FileStream(file, If(offset = 0, FileMode.Create, FileMode.OpenOrCreate), FileAccess.Write)
+            stream.Position = offset
+            stream.Write(buffer, 0, buffer.Length)
+        End Using
+    End Sub
 
     Private Shared Function PayloadHash(files As List(Of String)) As String
         Dim canonical As New StringBuilder("PMSDAT1" & vbLf)
