@@ -2,6 +2,32 @@ Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 ''' <summary>
+''' SQL run directly on an SQLite file, its values bound as @p1, @p2, ... in order.
+''' </summary>
+Friend Module SqliteFile
+    Public Sub Execute(file As String, sql As String, values As Object())
+        Using connection As New SqliteConnection("Data Source=" & file)
+            connection.Open()
+            Using command = connection.CreateCommand()
+                command.CommandText = sql
+                For index = 0 To values.Length - 1
+                    command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
+                Next
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Public Function Query(file As String, sql As String) As DataTable
+        Dim table As New DataTable()
+        Using adapter As New SqliteDataAdapter(sql, "Data Source=" & file)
+            adapter.Fill(table)
+        End Using
+        Return table
+    End Function
+End Module
+
+''' <summary>
 ''' A company file made from stubs/pms-company.sql (unless the file named exists already) in a folder
 ''' of its own, seeded and read with SQLite directly.
 ''' </summary>
@@ -26,24 +52,11 @@ Friend NotInheritable Class CompanyFile
     End Property
 
     Public Sub Execute(sql As String, ParamArray values As Object())
-        Using connection As New SqliteConnection("Data Source=" & Path)
-            connection.Open()
-            Using command = connection.CreateCommand()
-                command.CommandText = sql
-                For index = 0 To values.Length - 1
-                    command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
-                Next
-                command.ExecuteNonQuery()
-            End Using
-        End Using
+        SqliteFile.Execute(Path, sql, values)
     End Sub
 
     Public Function Query(sql As String) As DataTable
-        Dim table As New DataTable()
-        Using adapter As New SqliteDataAdapter(sql, "Data Source=" & Path)
-            adapter.Fill(table)
-        End Using
-        Return table
+        Return SqliteFile.Query(Path, sql)
     End Function
 
     Public Function Scalar(sql As String) As Object
@@ -171,24 +184,11 @@ Friend NotInheritable Class StandInServer
     ''' Runs SQL on the server's SQLite file, as a tester fills it.
     ''' </summary>
     Public Sub Execute(sql As String, ParamArray values As Object())
-        Using connection As New SqliteConnection("Data Source=" & IO.Path.Combine(DataFolder, "pmsserver.db"))
-            connection.Open()
-            Using command = connection.CreateCommand()
-                command.CommandText = sql
-                For index = 0 To values.Length - 1
-                    command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
-                Next
-                command.ExecuteNonQuery()
-            End Using
-        End Using
+        SqliteFile.Execute(IO.Path.Combine(DataFolder, "pmsserver.db"), sql, values)
     End Sub
 
     Public Function Query(sql As String) As DataTable
-        Dim table As New DataTable()
-        Using adapter As New SqliteDataAdapter(sql, "Data Source=" & IO.Path.Combine(DataFolder, "pmsserver.db"))
-            adapter.Fill(table)
-        End Using
-        Return table
+        Return SqliteFile.Query(IO.Path.Combine(DataFolder, "pmsserver.db"), sql)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -19,8 +19,7 @@ Namespace My
         ''' for every other command line.
         ''' </summary>
         Friend Shared Function RunHelper(ByVal args As IList(Of String), ByRef exitCode As Integer) As Boolean
-            Dim mode As String = If(args.Count > 0 AndAlso args(0).StartsWith("/"), args(0).ToLowerInvariant(), "")
-            Select Case mode
+            Select Case ModeOf(args)
                 Case "/billoncloud"
                     exitCode = mdlBillsOnCloud.BillOnCloudWithSMS(args(1), args(2), args(3), args(4), args(5), args(6))
                 Case "/loyalty"
@@ -45,6 +44,13 @@ Namespace My
         End Function
 
         ''' <summary>
+        ''' The helper run's /mode in lower case, or "" for the plain command line.
+        ''' </summary>
+        Private Shared Function ModeOf(ByVal args As IList(Of String)) As String
+            Return If(args.Count > 0 AndAlso args(0).StartsWith("/"), args(0).ToLowerInvariant(), "")
+        End Function
+
+        ''' <summary>
         ''' Reads the command line the desktop suite starts the program with and returns the form
         ''' to run: "&lt;company connection string&gt;" &lt;registration no&gt; opens the main
         ''' window, after both values are put into MailModule; the helper runs of the desktop suite
@@ -58,7 +64,7 @@ Namespace My
             Catch ex As Exception
                 GlobalErrorHandler.LogMessage("F1 help start failed: " & ex.Message, "CreateStartForm", "MyApplication.vb")
             End Try
-            Dim mode As String = If(args.Count > 0 AndAlso args(0).StartsWith("/"), args(0).ToLowerInvariant(), "")
+            Dim mode As String = ModeOf(args)
             If mode = "/upload" Then
                 MailModule.ConnectionString = args(1)
                 MailModule.RegistrationNo = args(2)

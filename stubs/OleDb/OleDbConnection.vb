@@ -122,21 +122,32 @@ Namespace Global.System.Data.OleDb
             For Each name As String In New String() {"TABLE_CATALOG", "TABLE_SCHEMA", "TABLE_NAME", "TABLE_TYPE", "DESCRIPTION"}
                 result.Columns.Add(name, GetType(String))
             Next
-            Dim tableName As String = RestrictionAt(restrictions, 2)
             Dim tableType As String = RestrictionAt(restrictions, 3)
+            For Each table As KeyValuePair(Of String, String) In OwnTables(RestrictionAt(restrictions, 2))
+                If tableType IsNot Nothing AndAlso Not String.Equals(table.Value, tableType, StringComparison.OrdinalIgnoreCase) Then Continue For
+                result.Rows.Add(DBNull.Value, DBNull.Value, table.Key, table.Value, DBNull.Value)
+            Next
+            Return result
+        End Function
+
+        ''' <summary>
+        ''' The file's own tables and views by name, each with its type ("TABLE" or "VIEW"); only
+        ''' the one named when a name is given.
+        ''' </summary>
+        Private Function OwnTables(wanted As String) As List(Of KeyValuePair(Of String, String))
+            Dim tables As New List(Of KeyValuePair(Of String, String))()
             Using command As SqliteCommand = Inner.CreateCommand()
                 command.CommandText = "SELECT name, type FROM sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' ORDER BY name"
                 Using reader As SqliteDataReader = command.ExecuteReader()
                     While reader.Read()
                         Dim name As String = reader.GetString(0)
-                        Dim type As String = reader.GetString(1).ToUpperInvariant()
-                        If tableName IsNot Nothing AndAlso Not String.Equals(name, tableName, StringComparison.OrdinalIgnoreCase) Then Continue While
-                        If tableType IsNot Nothing AndAlso Not String.Equals(type, tableType, StringComparison.OrdinalIgnoreCase) Then Continue While
-                        result.Rows.Add(DBNull.Value, DBNull.Value, name, type, DBNull.Value)
+                        If wanted Is Nothing OrElse String.Equals(name, wanted, StringComparison.OrdinalIgnoreCase) Then
+                            tables.Add(New KeyValuePair(Of String, String)(name, reader.GetString(1).ToUpperInvariant()))
+                        End If
                     End While
                 End Using
             End Using
-            Return result
+            Return tables
         End Function
 
         ''' <summary>
@@ -157,18 +168,7 @@ Namespace Global.System.Data.OleDb
             result.Columns.Add("IS_NULLABLE", GetType(Boolean))
             result.Columns.Add("DATA_TYPE", GetType(Integer))
             result.Columns.Add("CHARACTER_MAXIMUM_LENGTH", GetType(Long))
-            Dim wanted As String = RestrictionAt(restrictionValues, 2)
-            Dim tables As New List(Of String)()
-            Using command As SqliteCommand = Inner.CreateCommand()
-                command.CommandText = "SELECT name FROM sqlite_master WHERE type IN ('table','view') AND name NOT LIKE 'sqlite%' ORDER BY name"
-                Using reader As SqliteDataReader = command.ExecuteReader()
-                    While reader.Read()
-                        Dim name As String = reader.GetString(0)
-                        If wanted Is Nothing OrElse String.Equals(name, wanted, StringComparison.OrdinalIgnoreCase) Then tables.Add(name)
-                    End While
-                End Using
-            End Using
-            For Each table As String In tables
+            For Each table As String In OwnTables(RestrictionAt(restrictionValues, 2)).Select(Function(t) t.Key)
                 Using command As SqliteCommand = Inner.CreateCommand()
                     command.CommandText = "PRAGMA table_info([" & table & "])"
                     Using reader As SqliteDataReader = command.ExecuteReader()

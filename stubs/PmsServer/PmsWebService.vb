@@ -125,13 +125,7 @@ Partial Public Class PmsWebService
         Dim folder As String = Path.Combine(Store.DataFolder, "remote")
         Directory.CreateDirectory(folder)
         Dim file As String = Path.Combine(folder, safeName & ".db")
-        If Not IO.File.Exists(file) Then
-            Using connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file), command = connection.CreateCommand()
-                connection.Open()
-                command.CommandText = IO.File.ReadAllText(Path.Combine(Store.ProgramFolder, "pms-company.sql"))
-                command.ExecuteNonQuery()
-            End Using
-        End If
+        Store.CreateIfMissing(file, "pms-company.sql")
         Return "Data Source=" & file & ";Initial Catalog=" & safeName
     End Function
 

@@ -29,7 +29,7 @@ Module Program
         Console.WriteLine("PmsServer listening on http://127.0.0.1:" & port.ToString() & "/pmswebservice.asmx")
         While True
             Dim context As HttpListenerContext = listener.GetContext()
-            Threading.ThreadPool.QueueUserWorkItem(Sub() Serve(context, host, dataFolder))
+            Threading.ThreadPool.QueueUserWorkItem(Sub() Serve(context, host))
         End While
         Return 0
     End Function
@@ -46,7 +46,7 @@ Module Program
         Return site
     End Function
 
-    Private Sub Serve(context As HttpListenerContext, host As AspHost, dataFolder As String)
+    Private Sub Serve(context As HttpListenerContext, host As AspHost)
         Try
             Dim request As HttpListenerRequest = context.Request
             Dim body As Byte()
@@ -55,7 +55,7 @@ Module Program
                 body = buffer.ToArray()
             End Using
             If request.HttpMethod = "GET" AndAlso request.RawUrl.StartsWith("http://", StringComparison.OrdinalIgnoreCase) AndAlso Not request.Url.IsLoopback Then
-                ServeFile(context, dataFolder, New Uri(request.RawUrl))
+                ServeFile(context, New Uri(request.RawUrl))
                 Return
             End If
             Dim headers As New List(Of String())()
@@ -90,10 +90,10 @@ Module Program
     ''' <summary>
     ''' A plain download of a hard-coded host: the file &lt;files&gt;/&lt;host&gt;/&lt;path&gt;.
     ''' </summary>
-    Private Sub ServeFile(context As HttpListenerContext, dataFolder As String, url As Uri)
+    Private Sub ServeFile(context As HttpListenerContext, url As Uri)
         Dim relative As String = Uri.UnescapeDataString(url.AbsolutePath).TrimStart("/"c)
-        Dim file As String = IO.Path.GetFullPath(IO.Path.Combine(dataFolder, "files", url.Host, relative))
-        If Not file.StartsWith(IO.Path.Combine(dataFolder, "files"), StringComparison.Ordinal) OrElse Not IO.File.Exists(file) Then
+        Dim file As String = IO.Path.GetFullPath(IO.Path.Combine(Store.FilesFolder, url.Host, relative))
+        If Not file.StartsWith(Store.FilesFolder, StringComparison.Ordinal) OrElse Not IO.File.Exists(file) Then
             context.Response.StatusCode = 404
             Return
         End If

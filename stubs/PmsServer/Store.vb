@@ -20,13 +20,19 @@ Public NotInheritable Class Store
     Public Shared Sub Prepare(folder As String)
         DataFolder = folder
         Directory.CreateDirectory(FilesFolder)
-        If File.Exists(DatabaseFile) Then Return
-        Using connection As New SqliteConnection("Data Source=" & DatabaseFile)
+        CreateIfMissing(DatabaseFile, "pmsserver.sql")
+    End Sub
+
+    ''' <summary>
+    ''' Makes the SQLite file from the schema file of that name beside PmsServer.exe, unless the
+    ''' file exists.
+    ''' </summary>
+    Public Shared Sub CreateIfMissing(databaseFile As String, schemaFileName As String)
+        If File.Exists(databaseFile) Then Return
+        Using connection As New SqliteConnection("Data Source=" & databaseFile), command = connection.CreateCommand()
             connection.Open()
-            Using command = connection.CreateCommand()
-                command.CommandText = File.ReadAllText(Path.Combine(ProgramFolder, "pmsserver.sql"))
-                command.ExecuteNonQuery()
-            End Using
+            command.CommandText = File.ReadAllText(Path.Combine(ProgramFolder, schemaFileName))
+            command.ExecuteNonQuery()
         End Using
     End Sub
 
@@ -56,9 +62,7 @@ Public NotInheritable Class Store
         Dim table As New DataTable("Table")
         Using connection = Open(), command = connection.CreateCommand()
             command.CommandText = Regex.Replace(sql, "\bISNULL\s*\(", "IFNULL(", RegexOptions.IgnoreCase)
-            For index = 0 To values.Length - 1
-                command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
-            Next
+            Bind(command, values)
             Using reader = command.ExecuteReader()
                 table.Load(reader)
             End Using
@@ -69,10 +73,17 @@ Public NotInheritable Class Store
     Public Shared Function Execute(sql As String, ParamArray values As Object()) As Integer
         Using connection = Open(), command = connection.CreateCommand()
             command.CommandText = sql
-            For index = 0 To values.Length - 1
-                command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
-            Next
+            Bind(command, values)
             Return command.ExecuteNonQuery()
         End Using
     End Function
+
+    ''' <summary>
+    ''' The values as @p1, @p2, ... in order.
+    ''' </summary>
+    Private Shared Sub Bind(command As SqliteCommand, values As Object())
+        For index = 0 To values.Length - 1
+            command.Parameters.AddWithValue("@p" & (index + 1).ToString(), values(index))
+        Next
+    End Sub
 End Class
