@@ -21,7 +21,7 @@ Partial Public Class frmFrmPMSDataIntegration
         ShowUploadDebugStatus(operationName & " started.", False)
         Dim timer As Stopwatch = Stopwatch.StartNew()
         Dim work As Task(Of T) = Task.Run(Of T)(operation)
-        Do Until work.Wait(50)
+        Do Until CType(work, IAsyncResult).AsyncWaitHandle.WaitOne(50)
             Application.DoEvents()
         Loop
         timer.Stop()

@@ -100,7 +100,7 @@ Partial Public Class frmFrmPMSDataIntegration
 
             Dim tableList As DataTable = ExecuteResponsiveOperation(Function() receiver.asGetEcommTableList(), "Reading the upload table list...", "Upload table list")
             Dim uploader As New g() With {.bp = receiver, .bo = lblRegNo.Text.Trim(), .bz = New clsGenerateScript(), .bu = integrityRepairRequired,
-                                          .ca = lblRegNo.Text.Trim() & "_" & DateTime.Now.ToString("yyyyMMddHHmmss"), .bv = ChangedProductCodes(),
+                                          .ca = lblRegNo.Text.Trim() & "_" & DateTime.Now.ToString("yyyyMMddHHmmss"), .bv = If(cbUploadAll.Checked, "", ChangedProductCodes()),
                                           .cc = New Dictionary(Of String, IList(Of String))(StringComparer.OrdinalIgnoreCase)}
             uploader.ce = New UploadOperationContext(Nothing) With {.UploadAuth = uploadAuthorization, .Connection = New OleDbConnection(conStr), .Owner = Me}
             pbar.Minimum = 0

@@ -30,7 +30,7 @@ Public Class EcommerceUploadTests
                 form.cbUploadAll.Checked = True
                 form.btnStartUpload.PerformClick()
                 Assert.StartsWith("Upload finished with errors", form.lblInfo.Text)
-                Assert.Contains("The licence is not active or upload-enabled.", form.lblInfo.Text)
+                Assert.Contains("The licence is not active or upload-enabled. Please contact PMS Central Support Center.", form.lblInfo.Text)
                 Assert.Contains("Level1 Has No Record Found!", boxes.Texts(0))
             End Using
             Assert.False(IO.File.Exists(IO.Path.Combine(server.DataFolder, "ecommerce", "REG01", "store.db")) AndAlso ReceiverStore(server).Query("SELECT name FROM sqlite_master WHERE name='PARTY'").Rows.Count > 0)
@@ -77,6 +77,30 @@ Public Class EcommerceUploadTests
             Finally
                 IO.Directory.Delete(photos, True)
             End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFullUploadKeepsEveryProductAndStockRowAndAnIncrementalOneMergesTheLoggedProducts()
+        Using server As New StandInServer(), company As New CompanyFile(), boxes As New MessageBoxes()
+            server.Execute("INSERT INTO EcommTableList VALUES ('product','pno1'),('stock','pno1,batchno')")
+            company.Execute("INSERT INTO product(pno1,pname) VALUES (1,'Paracetamol'),(2,'Syrup'),(3,'Balm')")
+            company.Execute("INSERT INTO stock(pno1,batchno,Quantity) VALUES (1,'B1',5),(2,'B2',7),(3,'B3',9)")
+            company.Execute("INSERT INTO userlogproduct VALUES (2)")
+            Using form = OpenForm(company)
+                form.cbUploadAll.Checked = True
+                Assert.True(form.RunEcommerceUpload(OwnSession()), form.lblInfo.Text)
+                Dim received = ReceiverStore(server)
+                Assert.Equal(3L, received.Scalar("SELECT COUNT(*) FROM PRODUCT"))
+                Assert.Equal(3L, received.Scalar("SELECT COUNT(*) FROM STOCK"))
+
+                company.Execute("UPDATE product SET pname=pname || ' New'")
+                company.Execute("INSERT INTO userlogproduct VALUES (2)")
+                form.cbUploadAll.Checked = False
+                Assert.True(form.RunEcommerceUpload(OwnSession()), form.lblInfo.Text)
+                Assert.Equal("Paracetamol,Syrup New,Balm", String.Join(",", received.Query("SELECT PNAME FROM PRODUCT ORDER BY PNO1").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0)))))
+                Assert.Equal(3L, received.Scalar("SELECT COUNT(*) FROM STOCK"))
+            End Using
         End Using
     End Sub
 

@@ -37,6 +37,21 @@ Public Class LicenceCheckTests
     End Sub
 
     <Fact>
+    Public Sub TheUploadRunIsRefusedByTheSameCheckBeforeTheCompanyFileIsTouched()
+        Using server As New StandInServer(), company As New CompanyFile(), boxes As New MessageBoxes()
+            server.Execute("INSERT INTO DOWNLM VALUES ('REG01',0,0,0,5)")
+            server.Execute("INSERT INTO EcommTableList VALUES ('party','pcode')")
+            company.Execute("INSERT INTO party(pcode,pname) VALUES (1,'A''s & B')")
+            Dim before = IO.File.ReadAllBytes(company.Path)
+            Dim exitCode As Integer = -1
+            Assert.True(Global.lannoNo.My.MyApplication.RunHelper(New String() {"/upload", company.ConnectionString, "REG01"}, exitCode))
+            Assert.Equal(1, exitCode)
+            Assert.Empty(boxes.Texts)
+            Assert.Equal(before, IO.File.ReadAllBytes(company.Path))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UserManagementShowsTheActiveUsersOutOfTheLicencesCount()
         Using server As New StandInServer(), company As New CompanyFile()
             server.Execute("INSERT INTO DOWNLM VALUES ('REG01',1,1,1,5)")

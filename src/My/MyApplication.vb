@@ -15,11 +15,19 @@ Namespace My
         End Sub
 
         ''' <summary>
-        ''' Runs the helper run the command line names, if it is one that opens no window; False
-        ''' for every other command line.
+        ''' Runs the helper run the command line names, if it is one that opens no window, and the
+        ''' licence check of /upload (refused: exit code 1); False for every other command line
+        ''' and for an /upload that the check lets through.
         ''' </summary>
         Friend Shared Function RunHelper(ByVal args As IList(Of String), ByRef exitCode As Integer) As Boolean
             Select Case ModeOf(args)
+                Case "/upload"
+                    MailModule.ConnectionString = args(1)
+                    MailModule.RegistrationNo = args(2)
+                    Using check As New frmAuthenticationChecking()
+                        If check.CheckingDatabase() AndAlso New pmsservice.pmsWebService().asWSCheckServices(8, args(2), Format(Now.Date, "dd/MM/yyyy"), True) <> "FAILED" Then Return False
+                    End Using
+                    exitCode = 1
                 Case "/billoncloud"
                     exitCode = mdlBillsOnCloud.BillOnCloudWithSMS(args(1), args(2), args(3), args(4), args(5), args(6))
                 Case "/loyalty"
