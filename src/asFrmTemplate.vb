@@ -207,6 +207,10 @@ L0:
             Me.dg3.Rows(rr).Cells(10).Value = asTabl.Rows(rr).Item("scheme")
             Me.dg3.Rows(rr).Cells(11).Value = asTabl.Rows(rr).Item("orgrate")
         Next
+        ' Rows.Add made the first row's tick cell current, and EditOnEnter put it in edit before
+        ' its value was set. Under Mono that edit keeps False and writes it back when another cell
+        ' is entered, so it is ended unsaved here.
+        Me.dg3.CancelEdit()
         Me.lblItemList.Text = "Invoice No: " & invno & " items list."
         If asConn.State = ConnectionState.Open Then asConn.Close()
 
@@ -564,7 +568,7 @@ L0:
         ' quantity and cover only this party. The last rate, discount, scheme, quantity, free, tax
         ' and orgrate come from saledetail joined on product alone, so they may come from any
         ' party's invoice. Only the top 100 products by total are returned.
-        asSQL = "SELECT TOP 100 K.PNO1,P.PNAME,A.TOT, LTRIM(RTRIM(P.PACK1))+'X'+LTRIM(RTRIM(PACK2)) AS" & _
+        asSQL = "SELECT TOP 100 K.PNO1,P.PNAME,K.TOT, LTRIM(RTRIM(P.PACK1))+'X'+LTRIM(RTRIM(PACK2)) AS" & _
                 " PACKING, " & _
                 " SUM(ST.QUANTITY) AS totStock,K.AA AS RATE, K.SCHEME,K.DISC,K.QTY,K.FREE,K.TAX,k.orgrate " & _
                 " FROM  " & _
@@ -615,6 +619,7 @@ L0:
             Me.dg3.Rows(rr).Cells(10).Value = IIf(IsDBNull(asTabl.Rows(rr).Item("SCHEME")) = True, "", asTabl.Rows(rr).Item("SCHEME"))
             Me.dg3.Rows(rr).Cells(11).Value = IIf(IsDBNull(asTabl.Rows(rr).Item("orgrate")) = True, "", asTabl.Rows(rr).Item("orgrate"))
         Next
+        Me.dg3.CancelEdit()
         Me.lblItemList.Text = "Most frequent sold products list"
         If asConn.State = ConnectionState.Open Then asConn.Close()
 

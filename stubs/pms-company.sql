@@ -69,10 +69,11 @@ CREATE TABLE sale (invno varchar(20) PRIMARY KEY, invdate datetime, seriesname v
   narration varchar(200), INVOICETYPE int DEFAULT 0, TEMPLATENAME varchar(50));
 
 CREATE TABLE transferout (invno varchar(20) PRIMARY KEY, invdate datetime, pcode int DEFAULT 0, TEMPLATENAME varchar(50));
-CREATE TABLE transferoutdetail (invno varchar(20), pno1 int DEFAULT 0, quantity double DEFAULT 0);
+CREATE TABLE transferoutdetail (invno varchar(20), pno1 int DEFAULT 0, quantity double DEFAULT 0, freequantity double DEFAULT 0,
+  repqty double DEFAULT 0);
 
 CREATE TABLE saledetail (invno varchar(20), pno1 int DEFAULT 0, batchno varchar(50), productpos int DEFAULT 0,
-  quantity double DEFAULT 0, freequantity double DEFAULT 0, rate double DEFAULT 0, orgrate double DEFAULT 0,
+  quantity double DEFAULT 0, freequantity double DEFAULT 0, repqty double DEFAULT 0, rate double DEFAULT 0, orgrate double DEFAULT 0,
   discountper double DEFAULT 0, discount1 double DEFAULT 0, scheme varchar(50), taxper varchar(50),
   amount money DEFAULT 0, netamount money DEFAULT 0);
 

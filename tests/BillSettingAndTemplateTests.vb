@@ -95,6 +95,53 @@ Public Class BillSettingAndTemplateTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A pick ends the run with Application.Exit; its quit message is taken here, so the message
+    ''' loops of later tests keep running.
+    ''' </summary>
+    Private Shared Sub TakeTheQuitMessage()
+        Dim drain As New Timer() With {.Interval = 200}
+        AddHandler drain.Tick, Sub()
+                                   drain.Stop()
+                                   Application.ExitThread()
+                               End Sub
+        drain.Start()
+        Application.Run()
+        drain.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub FrequentProductsListThePartysSalesAndEditingOneLineKeepsTheOtherLinesTicked()
+        Using company As New CompanyFile(), boxes As New MessageBoxes()
+            company.Execute("INSERT INTO product(pno1,pname,pack1,pack2) VALUES (1,'Paracet 500','10','1'),(2,'Amoxy 250','6','1')")
+            company.Execute("INSERT INTO sale(invno,invdate,pcode) VALUES ('SA-11','2026-12-01 00:00:00',101),('SA-12','2026-12-05 00:00:00',101)")
+            company.Execute("INSERT INTO saledetail(invno,pno1,productpos,quantity,freequantity,rate) VALUES ('SA-11',1,1,5,0,20),('SA-11',2,2,4,1,50),('SA-12',1,1,5,0,22)")
+            Dim file = IO.Path.Combine(Application.StartupPath, "asSaleItemTemp.txt")
+            Dim form = DirectCast(Global.lannoNo.My.MyApplication.CreateStartForm(New String() {"/template", company.ConnectionString, "101", "Gamma Stores"}), lannoNo.asFrmTemplate)
+            Try
+                form.Show()
+                Assert.Equal({"Paracet 500", "Amoxy 250"}, form.dg3.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(2).Value)))
+                Assert.Equal(22.0, CDbl(form.dg3.Rows(0).Cells(6).Value))
+                form.dg3.CurrentCell = form.dg3.Rows(1).Cells(7)
+                Assert.True(CBool(form.dg3.Rows(0).Cells(0).Value))
+
+                form.ComboBox2.SelectedIndex = 0
+                FormDriver.Raise(form, "ComboBox2_SelectionChangeCommitted", EventArgs.Empty)
+                form.dg1.CurrentCell = form.dg1.Rows(1).Cells(2)
+                Assert.Equal("Invoice No: SA-11 items list.", form.lblItemList.Text)
+                form.dg3.CurrentCell = form.dg3.Rows(1).Cells(7)
+                form.dg3.EditingControl.Text = "9"
+                form.dg3.CurrentCell = form.dg3.Rows(1).Cells(8)
+                form.btnAcceptItems.PerformClick()
+                TakeTheQuitMessage()
+                Assert.Equal({"1|PMS|Paracet 500|PMS|5", "2|PMS|Amoxy 250|PMS|9"}, IO.File.ReadAllLines(file).Select(Function(l) l.Substring(0, l.IndexOf("|PMS|", l.IndexOf("|PMS|", 6) + 5))))
+            Finally
+                form.Dispose()
+                IO.File.Delete(file)
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub TheTemplateDialogNamesAnInvoiceThatTheListShowsAndAPickWritesTheXml()
         Using company As New CompanyFile(), boxes As New MessageBoxes()
@@ -132,16 +179,7 @@ Public Class BillSettingAndTemplateTests
                     form.dg1.CurrentCell = form.dg1.Rows(1).Cells(0)
                     FormDriver.Raise(form, "dg1_CellClick", New DataGridViewCellEventArgs(0, 1))
                 End Using
-                ' The pick ends the run with Application.Exit; its quit message is taken here, so
-                ' the message loops of later tests keep running.
-                Dim drain As New Timer() With {.Interval = 200}
-                AddHandler drain.Tick, Sub()
-                                           drain.Stop()
-                                           Application.ExitThread()
-                                       End Sub
-                drain.Start()
-                Application.Run()
-                drain.Dispose()
+                TakeTheQuitMessage()
                 Dim written = XDocument.Load(xml)
                 Assert.Equal("INV", written.Root.Element("Product").Element("TYPE").Value)
                 Assert.Equal("S1", written.Root.Element("Product").Element("INVNO").Value)
