@@ -99,7 +99,7 @@ Public Class mkm_party_product_saledetail
             tmpStr = "asGetMissginInvList"
             tmpStr += vbNewLine & Now.ToString & " Query Making"
             ' Rows come newest first, so csno runs downward within a series, as the walk below
-            ' needs; once the view's sort is set, later series follow that sort instead.
+            ' needs.
             cmd = "select  invno, invdate, seriesname, csno   from sale order by invdate desc, csno desc"
             tmpStr += vbNewLine & Now.ToString & " DB Opening"
 
@@ -139,9 +139,11 @@ Public Class mkm_party_product_saledetail
                 Dim ViewSaleList As New DataTable
                 Dim viewasm As New DataView
                 ' The filter set here stays on the table's DefaultView until the next series
-                ' replaces it.
+                ' replaces it. The sort that the gap search of an earlier series left on it is
+                ' cleared, so every series is read in the query's order.
                 viewasm = salList.DefaultView
                 viewasm.RowFilter = "seriesname='" & tempR & "'"
+                viewasm.Sort = ""
 
 
                 Dim tempListSale As New DataTable
@@ -204,8 +206,7 @@ Public Class mkm_party_product_saledetail
                                             viewsa = salList.DefaultView
                                             ' This is the same shared DefaultView that carries the
                                             ' series filter, and Find needs this sort key. The
-                                            ' Sort stays set, so tables built from the view for
-                                            ' later series come out in invno order.
+                                            ' next series clears it before its rows are read.
                                             viewsa.Sort = "invno"
 
                                             For miss As Integer = previnvcs + 1 To previnvstartsr - 1

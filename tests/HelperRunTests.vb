@@ -108,23 +108,23 @@ Public Class HelperRunTests
     Public Sub MissingInvoiceScanListsTheGapsOfEachSeriesOnceADay()
         Using company As New CompanyFile()
             Dim day = Date.Today.ToString("yyyy-MM-dd 00:00:00")
-            For Each sale In New Object() {New Object() {"A1", "A", 1}, New Object() {"A2", "A", 2}, New Object() {"A4", "A", 4}, New Object() {"B1", "B", 1}, New Object() {"B2", "B", 2}}
-                company.Execute("INSERT INTO sale(invno,invdate,seriesname,csno) VALUES (@p1,@p2,@p3,@p4)", sale(0), day, sale(1), sale(2))
+            For Each sale In {"A1", "A2", "A4", "A5", "A8", "B10", "B11", "B14"}
+                company.Execute("INSERT INTO sale(invno,invdate,seriesname,csno) VALUES (@p1,@p2,@p3,@p4)", sale, day, sale.Substring(0, 1), CInt(sale.Substring(1)))
             Next
             Run("/missinginv", company.Folder & "\company.accdb", company.ConnectionString)
 
             Dim log = IO.Path.Combine(company.Folder, "OPERATION", "PMSLOG", "INVMISSING", "sale_company.accdb_" & Date.Today.ToString("ddMMyy") & ".xml")
             Dim missing As New DataTable()
             missing.ReadXml(log)
-            Assert.Equal(1, missing.Rows.Count)
-            Assert.Equal({"A", "3", "A3"}, missing.Rows(0).ItemArray.Take(3).Select(Function(value) value.ToString()))
+            Assert.Equal({"A3", "A6", "A7", "B12", "B13"}, missing.Rows.Cast(Of DataRow)().Select(Function(row) CStr(row("mInvno"))).OrderBy(Function(invno) invno))
+            Assert.Equal({"B", "12"}, missing.Select("mInvno='B12'")(0).ItemArray.Take(2).Select(Function(value) value.ToString()))
 
             ' The day's log stands, so a new gap is not listed until the next day.
-            company.Execute("INSERT INTO sale(invno,invdate,seriesname,csno) VALUES ('A7',@p1,'A',7)", day)
+            company.Execute("INSERT INTO sale(invno,invdate,seriesname,csno) VALUES ('A10',@p1,'A',10)", day)
             Run("/missinginv", company.Folder & "\company.accdb", company.ConnectionString)
             missing = New DataTable()
             missing.ReadXml(log)
-            Assert.Equal(1, missing.Rows.Count)
+            Assert.Equal(5, missing.Rows.Count)
         End Using
     End Sub
 
