@@ -107,7 +107,7 @@ Public Class frmDownloadOrder
                 s = pmsFillDataTable(s, ConnectionString).Rows(0).Item(0).ToString
                 Dim q As String = ""
                 q = "insert into party ( pcode, pname, address1,  state, statecode, cdate, accounttype, phone1, EcomCustomer,pincode,email" & _
-                ") values(" & s & ",'" & fnSqlText(dr.Item("custname")) & "','" & fnSqlText(dr.Item("Address")) & "','" & fnSqlText(dr.Item("StateName")) & "','" & fnSqlText(dr.Item("StateCode")) & "',#" & dr.Item("creationdate") & "#,1,'" & fnSqlText(dr.Item("mobile")) & "','" & fnSqlText(dr.Item("sno")) & "','" & fnSqlText(dr.Item("PinCode")) & "','" & fnSqlText(dr.Item("email")) & "')"
+                ") values(" & s & ",'" & fnSqlText(dr.Item("custname")) & "','" & fnSqlText(dr.Item("Address")) & "','" & fnSqlText(dr.Item("StateName")) & "','" & fnSqlText(dr.Item("StateCode")) & "',#" & Format(dr.Item("creationdate"), "MM/dd/yyyy") & "#,1,'" & fnSqlText(dr.Item("mobile")) & "','" & fnSqlText(dr.Item("sno")) & "','" & fnSqlText(dr.Item("PinCode")) & "','" & fnSqlText(dr.Item("email")) & "')"
                 pmsRunQuery(q, ConnectionString)
             Next
             dt = New DataTable
@@ -298,7 +298,6 @@ Public Class frmDownloadOrder
                     End If
                     ItemQty = Convert.ToDouble(r.Item("qty"))
                     ItemGross = ItemQty * ItemMrp
-                    Gross = Gross + ItemGross
                     BatchNo = r.Item("BatchNo").ToString
                     If Not IsDBNull(r.Item("TaxPer")) Then
                         taxplan = CType(r.Item("TaxPer"), String)
@@ -379,7 +378,8 @@ Public Class frmDownloadOrder
                     TaxAmt = TaxCal_NET(ItemMrp, 0, ItemQty, 0, Disc, taxplan, 0, 0, 0, 0, 0, 0, 0, "")
                     TaxTotal = TaxTotal + TaxAmt
                     GrossTot = GrossTot + d9
-                    SubNetTot = (ItemQty * (ItemMrp - d9)) + TaxAmt
+                    Gross = Gross + ItemGross
+                    SubNetTot = (ItemGross - d9) + TaxAmt
                     ItemRate = SubNetTot / ItemQty
 
                     s = "INSERT INTO ORDERINDETAIL (SNO,PNO1,BATCHNO,QUANTITY,RATE,NETRATE,NETAMOUNT,TAXPER,TAX,AMOUNT,PRODUCTPOS,discountper,discount,ActualRate,qtyType,Discount1,Discount2,Discount3,Discount4,Discount1Amt,Discount2Amt,Discount3Amt,Discount4Amt)" & _

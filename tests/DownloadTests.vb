@@ -13,11 +13,11 @@ Public Class DownloadTests
     Public Sub OrderDownloadCreatesTheWebCustomerAndWritesTwoOrdersOfTwoItems()
         Using server As New StandInServer(), company As New CompanyFile(), boxes As New MessageBoxes()
             SeedCompany(company)
-            server.Execute("INSERT INTO WebCustomer(regno,sno,custname,Address,StateName,StateCode,creationdate,mobile,PinCode,email) VALUES ('REG01','W1','Asha Rao','2 MG Road','Karnataka','29','" & Today & " 09:30:00','9811111111','560001','asha@example.in')")
+            server.Execute("INSERT INTO WebCustomer(regno,sno,custname,Address,StateName,StateCode,creationdate,mobile,PinCode,email) VALUES ('REG01','W1','Asha Rao','2 MG Road','Karnataka','29','2026-11-05 09:30:00','9811111111','560001','asha@example.in')")
             server.Execute("INSERT INTO OnlineOrder(regno,custordid,orddate,partyname,gross,phone1,pcode,custsno,SourceOfOrder) VALUES " &
                            "('REG01','O1','" & Today & " 10:00:00','Asha Rao',250,'9811111111',NULL,'W1',20),('REG01','O2','" & Today & " 11:00:00','Ravi Kumar',150,'9800000001',101,NULL,20),('REG01','O3','" & Today & " 12:00:00','Nobody',0,'',0,NULL,20)")
-            server.Execute("INSERT INTO OnlineOrderDetail(regno,custordid,pno1,SaleRate,qty,BatchNo,TaxPer,discountper) VALUES " &
-                           "('REG01','O1',1,100,2,'',NULL,NULL),('REG01','O1',2,50,1,'S9','GST12',10),('REG01','O2',1,100,1,'B7','GST12',NULL),('REG01','O2',2,50,1,'S9','GST12',NULL)")
+            server.Execute("INSERT INTO OnlineOrderDetail(regno,custordid,pno1,SaleRate,qty,BatchNo,TaxPer,Discount1) VALUES " &
+                           "('REG01','O1',1,100,2,'',NULL,NULL),('REG01','O1',2,60,2,'S9','GST12',15),('REG01','O2',1,100,1,'B7','GST12',NULL),('REG01','O2',2,50,1,'S9','GST12',NULL)")
             lannoNo.MailModule.ConnectionString = company.ConnectionString
             lannoNo.MailModule.RegistrationNo = "REG01"
             Using form As New lannoNo.frmDownloadOrder()
@@ -26,8 +26,9 @@ Public Class DownloadTests
                 form.dtpTo.Value = Date.Today
                 form.btnSearch.PerformClick()
                 Assert.Equal(2, form.dg.Rows.Count)
-                Dim created = company.Query("SELECT pcode, pname, EcomCustomer FROM party WHERE EcomCustomer='W1'").Rows
+                Dim created = company.Query("SELECT pcode, pname, EcomCustomer, cdate FROM party WHERE EcomCustomer='W1'").Rows
                 Assert.Equal(1, created.Count)
+                Assert.Equal(New Date(2026, 11, 5), CDate(created(0)("cdate")))
                 Assert.Equal(102, CInt(created(0)("pcode")))
                 Assert.Equal(102L, server.Query("SELECT pcode FROM WebCustomer WHERE sno='W1'").Rows(0)(0))
                 Assert.Equal("102", form.dg.Rows(0).Cells(11).Value)
@@ -50,7 +51,9 @@ Public Class DownloadTests
                 Assert.Equal("GST12", items(0)("TAXPER"))
                 Assert.Equal(26.4D, Math.Round(CDec(items(0)("TAX")), 2))
                 Assert.Equal("S9", items(1)("BATCHNO"))
-                Assert.Equal(6D, Math.Round(CDec(items(1)("TAX")), 2))
+                Assert.Equal(14.4D, Math.Round(CDec(items(1)("TAX")), 2))
+                Assert.Equal(116.4D, Math.Round(CDec(items(1)("NETAMOUNT")), 2))
+                Assert.Equal(340D, CDec(orders(0)("TOTAL")))
                 Assert.Equal(4L, company.Scalar("SELECT COUNT(*) FROM orderindetail"))
                 Assert.Equal(2L, server.Query("SELECT COUNT(*) FROM OnlineOrder WHERE status='DOWNLOADED'").Rows(0)(0))
 
