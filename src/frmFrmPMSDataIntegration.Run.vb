@@ -214,7 +214,7 @@ Partial Public Class frmFrmPMSDataIntegration
             lblProgress.Text = "Product image " & (index + 1).ToString() & "/" & names.Count.ToString() & ": " & name
             Application.DoEvents()
             Dim fullName As String = Path.Combine(imageDirectory, name)
-            If Not String.Equals(Path.GetFileName(name), name, StringComparison.Ordinal) OrElse Not File.Exists(fullName) Then
+            If Not File.Exists(fullName) Then
                 missing.Add(name)
                 Continue For
             End If

@@ -11,7 +11,6 @@ Namespace Global.System.Data.OleDb
     Friend NotInheritable Class AccessSql
 
         Private Shared ReadOnly DateLiteral As New Regex("#\s*(\d{1,2})[/.-](\d{1,2})[/.-](\d{4})(?:\s+(\d{1,2}):(\d{2})(?::(\d{2}))?)?\s*#", RegexOptions.CultureInvariant)
-        Private Shared ReadOnly IsoDateLiteral As New Regex("#\s*(\d{4})-(\d{1,2})-(\d{1,2})(?:\s+(\d{1,2}):(\d{2})(?::(\d{2}))?)?\s*#", RegexOptions.CultureInvariant)
         Private Shared ReadOnly TimeLiteral As New Regex("#\s*(\d{1,2}):(\d{2})(?::(\d{2}))?\s*#", RegexOptions.CultureInvariant)
         Private Shared ReadOnly TopClause As New Regex("^(\s*SELECT\s+(?:DISTINCT\s+)?)TOP\s+(\d+)\s+", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
         Private Shared ReadOnly CastAsDate As New Regex("\bCAST\s*\(\s*([\w\.\[\]]+)\s+AS\s+DATE\s*\)", RegexOptions.IgnoreCase Or RegexOptions.CultureInvariant)
@@ -24,19 +23,17 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ''' <summary>
-        ''' Registers VAL, MID, LEN, FORMAT and the LAST and FIRST aggregates with the SQLite
-        ''' provider, once per process, before the first connection opens.
+        ''' Registers VAL, MID, LEN, FORMAT and the LAST aggregate with the SQLite provider, once
+        ''' per process, before the first connection opens.
         ''' </summary>
         Friend Shared Sub RegisterFunctions()
             SyncLock SyncRoot
                 If _functionsRegistered Then Return
                 SqliteFunction.RegisterFunction(GetType(ValFunction))
                 SqliteFunction.RegisterFunction(GetType(MidFunction))
-                SqliteFunction.RegisterFunction(GetType(MidToEndFunction))
                 SqliteFunction.RegisterFunction(GetType(LenFunction))
                 SqliteFunction.RegisterFunction(GetType(FormatFunction))
                 SqliteFunction.RegisterFunction(GetType(LastFunction))
-                SqliteFunction.RegisterFunction(GetType(FirstFunction))
                 _functionsRegistered = True
             End SyncLock
         End Sub
@@ -52,7 +49,6 @@ Namespace Global.System.Data.OleDb
             For index As Integer = 0 To parts.Count - 1
                 Dim part As String = parts(index)
                 If IsQuoted(part) Then Continue For
-                part = IsoDateLiteral.Replace(part, Function(m) DateText(CInt(m.Groups(1).Value), CInt(m.Groups(2).Value), CInt(m.Groups(3).Value), m))
                 part = DateLiteral.Replace(part, Function(m) UsDateText(m))
                 part = TimeLiteral.Replace(part, Function(m) "'1899-12-30 " & CInt(m.Groups(1).Value).ToString("00") & ":" & m.Groups(2).Value & ":" & If(m.Groups(3).Success, m.Groups(3).Value, "00") & "'")
                 part = CastAsDate.Replace(part, "date($1)")
@@ -177,15 +173,6 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
-    <SqliteFunction(Name:="MID", Arguments:=2, FuncType:=FunctionType.Scalar)>
-    Friend NotInheritable Class MidToEndFunction
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            If Convert.IsDBNull(args(0)) Then Return DBNull.Value
-            Return Microsoft.VisualBasic.Strings.Mid(Convert.ToString(args(0), CultureInfo.InvariantCulture), CInt(args(1)))
-        End Function
-    End Class
-
     <SqliteFunction(Name:="LEN", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend NotInheritable Class LenFunction
         Inherits SqliteFunction
@@ -212,17 +199,6 @@ Namespace Global.System.Data.OleDb
         Inherits SqliteFunction
         Public Overrides Sub [Step](args() As Object, stepNumber As Integer, ByRef contextData As Object)
             contextData = args(0)
-        End Sub
-        Public Overrides Function Final(contextData As Object) As Object
-            Return If(contextData, DBNull.Value)
-        End Function
-    End Class
-
-    <SqliteFunction(Name:="FIRST", Arguments:=1, FuncType:=FunctionType.Aggregate)>
-    Friend NotInheritable Class FirstFunction
-        Inherits SqliteFunction
-        Public Overrides Sub [Step](args() As Object, stepNumber As Integer, ByRef contextData As Object)
-            If stepNumber = 1 Then contextData = args(0)
         End Sub
         Public Overrides Function Final(contextData As Object) As Object
             Return If(contextData, DBNull.Value)
