@@ -362,6 +362,7 @@ Partial Class asFrmDownloadDbFromPMSCloud
         Me.Column1.Frozen = True
         Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
+        Me.Column1.ReadOnly = True
         Me.Column1.Width = 25
         '
         'Column2
@@ -445,13 +446,13 @@ Partial Class asFrmDownloadDbFromPMSCloud
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(845, 497)
-        Me.Controls.Add(Me.SplitContainer1)
         Me.Controls.Add(Me.lblTotalFiles)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.btnReject)
         Me.Controls.Add(Me.btnAccept)
+        Me.Controls.Add(Me.SplitContainer1)
         Me.Controls.Add(Me.AsFormSkin1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "asFrmDownloadDbFromPMSCloud"

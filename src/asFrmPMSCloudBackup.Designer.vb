@@ -126,6 +126,7 @@ Partial Class asFrmPMSCloudBackup
         Me.Column1.Frozen = True
         Me.Column1.HeaderText = ""
         Me.Column1.Name = "Column1"
+        Me.Column1.ReadOnly = True
         Me.Column1.Width = 25
         '
         'Column2

@@ -22,10 +22,24 @@ Public Class CloudBackupTests
     End Function
 
     Private Shared Function OpenBackup() As lannoNo.asFrmPMSCloudBackup
-        Dim form As New lannoNo.asFrmPMSCloudBackup()
-        form.lblRegNo.Text = "REG01"
+        Dim form = DirectCast(Global.lannoNo.My.MyApplication.CreateStartForm(New String() {"/backup", "REG01", ""}), lannoNo.asFrmPMSCloudBackup)
         form.Show()
         Return form
+    End Function
+
+    ''' <summary>
+    ''' A left click on a cell, as the grid gets it from the mouse.
+    ''' </summary>
+    Private Shared Sub ClickCell(grid As DataGridView, row As Integer, column As Integer)
+        Dim cell = grid.GetCellDisplayRectangle(column, row, False)
+        For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)})
+        Next
+    End Sub
+
+    Private Shared Function ChunkTimeouts() As Integer
+        Dim log = IO.Path.Combine(Application.StartupPath, "OPERATION", "errorlog", "GlobalErrorLog.txt")
+        Return If(IO.File.Exists(log), IO.File.ReadAllLines(log).Count(Function(line) line.Contains("[CHUNK-EXCEPTION]")), 0)
     End Function
 
     <Fact>
@@ -33,12 +47,18 @@ Public Class CloudBackupTests
         Using server As New StandInServer(), boxes As New MessageBoxes()
             Dim files = MakeCompanyFiles()
             Try
+                Dim timeouts = ChunkTimeouts()
                 Using form = OpenBackup()
                     Assert.Equal(2, form.dg.Rows.Count)
-                    form.cbSelect.Checked = True
+                    ClickCell(form.dg, 1, 0)
+                    ClickCell(form.dg, 0, 0)
+                    Assert.True(CBool(form.dg.Rows(1).Cells(0).Value) AndAlso CBool(form.dg.Rows(0).Cells(0).Value))
+                    ' A user's pause after the quota call: the next call must not wait on its connection.
+                    FormDriver.Pump(5000)
                     form.btnAccept.PerformClick()
                     Assert.Equal("2", form.Label7.Text)
                 End Using
+                Assert.Equal(timeouts, ChunkTimeouts())
                 Dim zips = IO.Directory.GetFiles(CloudFolder(server), "*.zip")
                 Assert.Equal(2, zips.Length)
                 For Each zip In zips
@@ -77,8 +97,15 @@ Public Class CloudBackupTests
             IO.File.WriteAllBytes(IO.Path.Combine(CloudFolder(server), "shop_151226101500.zip"), content)
             Dim target = IO.Path.Combine(Application.StartupPath, "AutoBackUp", "download", "REG01", "shop_151226101500.zip")
             Try
-                Using form As New lannoNo.asFrmDownloadDbFromPMSCloud()
+                Using form = DirectCast(Global.lannoNo.My.MyApplication.CreateStartForm(New String() {"/restore"}), lannoNo.asFrmDownloadDbFromPMSCloud)
                     form.Show()
+                    FormDriver.Pump(300)
+                    ' What the screen shows of the registration list: its white grid, not the skin behind it.
+                    Dim corner = form.dg1.PointToScreen(New Drawing.Point(form.dg1.Width - 5, form.dg1.Height - 5))
+                    Using shot As New Drawing.Bitmap(1, 1), canvas = Drawing.Graphics.FromImage(shot)
+                        canvas.CopyFromScreen(corner, Drawing.Point.Empty, New Drawing.Size(1, 1))
+                        Assert.Equal(Drawing.Color.White.ToArgb(), shot.GetPixel(0, 0).ToArgb())
+                    End Using
                     Assert.Equal("ALL", form.dg1.Rows(0).Cells(0).Value)
                     Assert.Equal("REG01", form.dg1.Rows(1).Cells(0).Value)
                     form.dg1.CurrentCell = form.dg1.Rows(1).Cells(0)

@@ -47,6 +47,9 @@ Module Program
     End Function
 
     Private Sub Serve(context As HttpListenerContext, host As AspHost)
+        ' Every answer closes its connection. A kept-alive connection was closed by the listener
+        ' without the client being told, and the next call sent on it waited until it timed out.
+        context.Response.KeepAlive = False
         Try
             Dim request As HttpListenerRequest = context.Request
             Dim body As Byte()
