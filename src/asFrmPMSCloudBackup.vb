@@ -303,13 +303,17 @@ Public Class asFrmPMSCloudBackup
                 Dim arrUploaded As Boolean = False
                 For uploadAttempt As Integer = 1 To 3
                     Try
+                        ' Each chunk is sent from a pool thread: Mono's HttpWebRequest can resume
+                        ' a call made on this UI thread through its SynchronizationContext, which
+                        ' never runs while the thread waits, so the call waited out its timeout.
+                        Dim asRegNo As String = Me.lblRegNo.Text
                         If rlicno = "" Then
                             ' Each chunk carries its start offset, so the service writes it at
                             ' that position. Without a licence number the registration number is
                             ' used.
-                            asFass = pmscloud.asUploadPartialFileOnPMSCLOUD(asFName, myByteArray, myStartPos, Me.lblRegNo.Text)
+                            asFass = Task.Run(Function() pmscloud.asUploadPartialFileOnPMSCLOUD(asFName, myByteArray, myStartPos, asRegNo)).GetAwaiter().GetResult()
                         Else
-                            asFass = pmscloud.asUploadPartialFileOnPMSCLOUD(asFName, myByteArray, myStartPos, rlicno)
+                            asFass = Task.Run(Function() pmscloud.asUploadPartialFileOnPMSCLOUD(asFName, myByteArray, myStartPos, rlicno)).GetAwaiter().GetResult()
                         End If
                     Catch cloudEx As Exception
                         asFass = "FAIL"
