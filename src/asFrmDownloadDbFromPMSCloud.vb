@@ -6,7 +6,8 @@ Public Class asFrmDownloadDbFromPMSCloud
     Private Sub asBindRegistrationNo()
         Dim objService As New lannoNo.pmsWebService.pmsWebServiceSoapClient
         Dim dtRegNo As New DataTable
-        dtRegNo = objService.asReturnRegistrationListFromPMSCloud()
+        ' From a pool thread, as the backup's chunks (asFrmPMSCloudBackup.asUploadFileOnWebServer).
+        dtRegNo = Task.Run(Function() objService.asReturnRegistrationListFromPMSCloud()).GetAwaiter().GetResult()
         dg1.DataSource = Nothing
         dg1.Rows.Clear()
         dg1.DataSource = dtRegNo
@@ -19,9 +20,9 @@ Public Class asFrmDownloadDbFromPMSCloud
         Dim objService As New lannoNo.pmsWebService.pmsWebServiceSoapClient
         Dim dtRegWiseFiles As New DataTable
         If asRegNo <> "ALL" Then
-            dtRegWiseFiles = objService.asReturnRegistrationWiseFiles(asRegNo)
+            dtRegWiseFiles = Task.Run(Function() objService.asReturnRegistrationWiseFiles(asRegNo)).GetAwaiter().GetResult()
         Else
-            dtRegWiseFiles = objService.asReturnRegistrationAllWiseFiles()
+            dtRegWiseFiles = Task.Run(Function() objService.asReturnRegistrationAllWiseFiles()).GetAwaiter().GetResult()
         End If
         dg2.DataSource = Nothing
         dg2.Rows.Clear()

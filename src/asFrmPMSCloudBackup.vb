@@ -400,7 +400,9 @@ Public Class asFrmPMSCloudBackup
     Public Sub asLoadCredentials()
         Dim asClientWS As New pmsWebService.pmsWebServiceSoapClient
         Dim res As Object()
-        res = asClientWS.pmsGetSizeInformationForCloud(Me.lblRegNo.Text)
+        Dim asRegNo As String = Me.lblRegNo.Text
+        ' From a pool thread, as each chunk in asUploadFileOnWebServer.
+        res = Task.Run(Function() asClientWS.pmsGetSizeInformationForCloud(asRegNo)).GetAwaiter().GetResult()
         If res.Length > 0 Then
             ' res(0) is the allotted space and res(1) the used space. Free space is the
             ' difference.
