@@ -52,6 +52,7 @@ Partial Class CatelogueManagement
         Me.GCompComboBox = New System.Windows.Forms.ComboBox()
         Me.RdDesc = New System.Windows.Forms.RadioButton()
         Me.RdAsc = New System.Windows.Forms.RadioButton()
+        Me.PnlSort = New System.Windows.Forms.Panel()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -175,8 +176,7 @@ Partial Class CatelogueManagement
         Me.GbControl.Controls.Add(Me.Label6)
         Me.GbControl.Controls.Add(Me.Label5)
         Me.GbControl.Controls.Add(Me.GCompComboBox)
-        Me.GbControl.Controls.Add(Me.RdDesc)
-        Me.GbControl.Controls.Add(Me.RdAsc)
+        Me.GbControl.Controls.Add(Me.PnlSort)
         Me.GbControl.Controls.Add(Me.Label4)
         Me.GbControl.Controls.Add(Me.Label3)
         Me.GbControl.Controls.Add(Me.Label2)
@@ -381,11 +381,20 @@ Partial Class CatelogueManagement
         Me.GCompComboBox.Size = New System.Drawing.Size(223, 26)
         Me.GCompComboBox.TabIndex = 3
         '
+        'PnlSort
+        '
+        Me.PnlSort.Controls.Add(Me.RdDesc)
+        Me.PnlSort.Controls.Add(Me.RdAsc)
+        Me.PnlSort.Location = New System.Drawing.Point(190, 62)
+        Me.PnlSort.Name = "PnlSort"
+        Me.PnlSort.Size = New System.Drawing.Size(160, 32)
+        Me.PnlSort.TabIndex = 95
+        '
         'RdDesc
         '
         Me.RdDesc.AutoSize = True
         Me.RdDesc.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.RdDesc.Location = New System.Drawing.Point(277, 67)
+        Me.RdDesc.Location = New System.Drawing.Point(87, 5)
         Me.RdDesc.Name = "RdDesc"
         Me.RdDesc.Size = New System.Drawing.Size(68, 24)
         Me.RdDesc.TabIndex = 96
@@ -396,7 +405,7 @@ Partial Class CatelogueManagement
         '
         Me.RdAsc.AutoSize = True
         Me.RdAsc.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.RdAsc.Location = New System.Drawing.Point(197, 66)
+        Me.RdAsc.Location = New System.Drawing.Point(7, 4)
         Me.RdAsc.Name = "RdAsc"
         Me.RdAsc.Size = New System.Drawing.Size(57, 24)
         Me.RdAsc.TabIndex = 95
@@ -522,6 +531,7 @@ Partial Class CatelogueManagement
     Public WithEvents Rball As System.Windows.Forms.RadioButton
     Public WithEvents RdDesc As System.Windows.Forms.RadioButton
     Public WithEvents RdAsc As System.Windows.Forms.RadioButton
+    Friend WithEvents PnlSort As System.Windows.Forms.Panel
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
