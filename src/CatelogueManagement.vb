@@ -2,8 +2,8 @@ Imports System.Data.OleDb
 
 ''' <summary>
 ''' Settings form for the catalogue. Each setting is one row in webRelatedParameter, keyed by
-''' FIELDNAME1. Every handler uses On Error Resume Next, so a failed step is skipped and the next
-''' one still runs.
+''' FIELDNAME1. Every handler except submit uses On Error Resume Next, so a failed step is skipped
+''' and the next one still runs. Submit stops at the first failed step and reports it.
 ''' </summary>
 Public Class CatelogueManagement
     Dim AscDesc As Boolean = True
@@ -45,7 +45,12 @@ Public Class CatelogueManagement
     End Sub
 
     Private Sub BtnSubmit_Click(sender As Object, e As EventArgs) Handles BtnSubmit.Click
-        On Error Resume Next
+        On Error GoTo SubmitFailed
+        ' The question is asked before any write runs.
+        If BtnSubmit.Text = "&Submit" Then
+            Dim MsgRes As Integer = MsgBox("Submit ???" & Chr(13) & "Are You Sure ?", vbQuestion + vbYesNo)
+            If MsgRes <> vbYes Then Exit Sub
+        End If
         Dim strSql As String = String.Empty
         Dim Flag As Integer
         Dim dt As New DataTable
@@ -90,7 +95,6 @@ Public Class CatelogueManagement
             cmd1.CommandText = strSql
             cmd1.CommandType = CommandType.Text
             cmd1.Connection = cn
-            flag1 = cmd1.ExecuteNonQuery()
 
             Dim valueofProduct As Integer = 0
             ' The codes are 0 for all, 1 for group and 2 for company. CatalogeSettingReadFunction
@@ -159,14 +163,15 @@ Public Class CatelogueManagement
             cmda.CommandText = strSql
             Flag = cmda.ExecuteNonQuery()
         End Using
-        ' All writes above have already run when this question is asked.
+        ' All writes above have run without error when this message is shown.
         If BtnSubmit.Text = "&Submit" Then
-            Dim MsgRes As Integer = MsgBox("Submit ???" & Chr(13) & "Are You Sure ?", vbQuestion + vbYesNo)
-            If MsgRes = vbYes Then
-                MsgBox("Submit Successful")
-            End If
+            MsgBox("Submit Successful")
         End If
         cn.Close()
+        Exit Sub
+SubmitFailed:
+        If cn IsNot Nothing Then cn.Close()
+        MsgBox("Submit failed" & Chr(13) & Err.Description, vbCritical)
     End Sub
     Sub CatalogeSettingReadFunction()
         On Error Resume Next
