@@ -42,11 +42,11 @@ Public Class asFrmDownloadDbFromPMSCloud
     End Sub
 
     Private Sub dg2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg2.CellClick
-        If e.ColumnIndex = 0 Then
-            If dg2.CurrentRow.Cells(0).Value = True Then
-                dg2.CurrentRow.Cells(0).Value = False
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
+            If dg2.Rows(e.RowIndex).Cells(0).Value = True Then
+                dg2.Rows(e.RowIndex).Cells(0).Value = False
             Else
-                dg2.CurrentRow.Cells(0).Value = True
+                dg2.Rows(e.RowIndex).Cells(0).Value = True
             End If
         End If
     End Sub
@@ -76,8 +76,15 @@ Public Class asFrmDownloadDbFromPMSCloud
 
     End Sub
 
+    Private asIsDownloading As Boolean = False
     Private Sub btnAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccept.Click
-        asDownLoadFiles()
+        If asIsDownloading Then Exit Sub
+        asIsDownloading = True
+        Try
+            asDownLoadFiles()
+        Finally
+            asIsDownloading = False
+        End Try
     End Sub
     Private Sub asDownLoadFiles()
         Dim totSelected As Integer = 0
@@ -130,27 +137,29 @@ Public Class asFrmDownloadDbFromPMSCloud
                 asFileName = dg2.Rows(i).Cells(1).Value.ToString.Replace(".accdb", ".zip")
                 Dim asPathName As String = "http://www.cloud-files.example/DB/PMSCLOUD/" & dg2.Rows(i).Cells(4).Value & "/" & asFileName
 
+                Dim response As HttpWebResponse = Nothing
+                Dim f As FileStream = Nothing
                 Try
                     Dim asLocalFile As String = asPath + "\" + dg2.Rows(i).Cells(1).Value.ToString.Replace(".accdb", ".zip")
                     If Not asIsInsideFolder(asPath, asLocalFile) Then
                         Throw New IOException("File name is outside the download folder.")
                     End If
                     Dim request As HttpWebRequest = CType(WebRequest.Create(asPathName), HttpWebRequest)
-                    Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
+                    response = CType(request.GetResponse(), HttpWebResponse)
                     Dim length As Integer = CInt(response.ContentLength)
                     Dim d As New ChangeTextsSafe(AddressOf ChangeTexts)
                     Me.Invoke(d, New Object() {length, 0, 0, 0})
 
-                    Dim f As New FileStream(asLocalFile, FileMode.Create, FileAccess.Write)
+                    f = New FileStream(asLocalFile, FileMode.Create, FileAccess.Write)
                     Dim buffer(4095) As Byte
                     Dim downloaded As Integer = 0
-                    Dim timer As New Stopwatch()
+                    Dim timer As Stopwatch = Stopwatch.StartNew()
                     Dim cycles As Integer = 0
                     Dim speed As Double = -1
                     Do
                         Dim bytesRead As Integer = response.GetResponseStream().Read(buffer, 0, 4096)
                         downloaded += bytesRead
-                        Dim percent As Long = ((downloaded * 100L) / length)
+                        Dim percent As Long = If(length > 0, ((downloaded * 100L) / length), 0)
                         dg2.Rows(i).Cells(6).Value = percent.ToString + "% downloded..."
                         Me.Invoke(d, New Object() {length, downloaded, CInt(percent), speed})
                         If bytesRead = 0 Then Exit Do
@@ -159,6 +168,8 @@ Public Class asFrmDownloadDbFromPMSCloud
                         If cycles >= 5 Then
                             speed = 4096 * 5 / (timer.ElapsedMilliseconds / 1000)
                             cycles = 0
+                            timer.Reset()
+                            timer.Start()
                         End If
                     Loop
                     response.GetResponseStream().Close()
@@ -169,7 +180,17 @@ Public Class asFrmDownloadDbFromPMSCloud
                     dg2.Rows(i).Cells(6).Value = "Download Completed"
                     totOk += 1
                 Catch ex As Exception
+                    If f IsNot Nothing Then
+                        Dim asPartFile As String = f.Name
+                        f.Close()
+                        File.Delete(asPartFile)
+                    End If
+                    dg2.Rows(i).Cells(5).Value = My.Resources.circle_cross
+                    dg2.Rows(i).Cells(6).Value = ex.Message
+                    dg2.Rows(i).Cells(6).Style.ForeColor = Color.Red
                     totErr += 1
+                Finally
+                    If response IsNot Nothing Then response.Close()
                 End Try
             End If
 
@@ -229,6 +250,10 @@ Public Class asFrmDownloadDbFromPMSCloud
     End Sub
 
     Private Sub asFrmDownloadDbFromPMSCloud_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If asIsDownloading Then
+            e.Cancel = True
+            Exit Sub
+        End If
         ZipFileName = Nothing
         fileName = Nothing
         GC.Collect()
