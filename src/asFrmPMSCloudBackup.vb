@@ -118,11 +118,11 @@ Public Class asFrmPMSCloudBackup
     Private Sub dg_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg.CellClick
         ' The grid edits only programmatically, so a click on the checkbox column toggles the
         ' value here.
-        If e.ColumnIndex = 0 Then
-            If Me.dg.CurrentRow.Cells(0).Value = True Then
-                Me.dg.CurrentRow.Cells(0).Value = False
+        If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
+            If Me.dg.Rows(e.RowIndex).Cells(0).Value = True Then
+                Me.dg.Rows(e.RowIndex).Cells(0).Value = False
             Else
-                Me.dg.CurrentRow.Cells(0).Value = True
+                Me.dg.Rows(e.RowIndex).Cells(0).Value = True
             End If
         End If
     End Sub
@@ -194,7 +194,7 @@ Public Class asFrmPMSCloudBackup
                 Me.dg.Rows(ix).Cells(5).Value = "Uploading..... Please wait.."
                 Application.DoEvents()
                 ' The timestamp suffix gives each upload its own name on the service.
-                Dim asfnN As String = Replace(Me.dg.Rows(ix).Cells(1).Value, ".accdb", "") & "_" & Format(Now, "ddMMyyhhmmss") & ".zip"
+                Dim asfnN As String = Replace(Me.dg.Rows(ix).Cells(1).Value, ".accdb", "") & "_" & Format(Now, "ddMMyyHHmmss") & ".zip"
                 asZFileName = asfnN
                 If Not File.Exists(fileName) Then
                     Me.dg.Rows(ix).Cells(4).Value = My.Resources.delete
@@ -368,6 +368,12 @@ Public Class asFrmPMSCloudBackup
             asFyle.Close()
 
             Return "FAILED"
+        Finally
+            Try
+                pmscloud.Close()
+            Catch
+                pmscloud.Abort()
+            End Try
         End Try
 
 
