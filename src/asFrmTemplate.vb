@@ -22,7 +22,7 @@ Public Class asFrmTemplate
     Private Sub asFrmTemplate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         On Error Resume Next
         If e.KeyCode = Keys.Escape Then Me.Close()
-        If e.KeyCode = Keys.Alt + Keys.O Then ComboBox2.Focus()
+        If e.KeyData = (Keys.Alt Or Keys.O) Then ComboBox2.Focus()
     End Sub
 
     Private Sub asFrmTemplate_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -418,6 +418,7 @@ L0:
         If cbScheme.Checked = True Then asSchemeX = "1"
         Dim asSum As Double = 0
         If ComboBox2.SelectedIndex = 0 Then
+            If dg1.CurrentRow Is Nothing Then Exit Sub
             ' If the expiry days are empty, zero or not numeric, 90 is used. "" gives 90, "45"
             ' stays "45".
             asMakeInv(dg1.CurrentRow.Cells(2).Value, "ITEMS", False, ddlBatchStyle.Text, IIf(Val(txtBatchExpiryLimits.Text) = 0, 90, txtBatchExpiryLimits.Text), asTaxX, asDiscX, asSchemeX)
