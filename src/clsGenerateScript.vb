@@ -89,6 +89,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "PRODLEVEL1_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -132,6 +133,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "PRODLEVEL2_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -173,6 +175,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "PRODLEVEL3_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -214,6 +217,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "PRODLEVEL4_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -256,6 +260,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "LEVELPRODUCTS_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -302,6 +307,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "PRODUCTGROUP_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -347,6 +353,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "UNIT_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -395,6 +402,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "PRODUCT_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -441,6 +449,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "TAXPLAN_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -488,6 +497,7 @@ Public Class clsGenerateScript
                 fileIndex += 1
                 filen = "PARTY_" & fileIndex.ToString & ".txt"
                 cnt = 0
+                sb.Clear()
             End If
         Next
 
@@ -600,7 +610,7 @@ Public Class clsGenerateScript
             If WebMno.Trim <> "" Then
                 ' Everything before the first "M" is dropped, so ",M12" becomes "M12". If there is
                 ' no "M", the joined string is kept as it is.
-                Dim startIndex = WebMno.IndexOf("M")
+                Dim startIndex = WebMno.Trim.IndexOf("M")
                 If startIndex <> -1 Then
                     WebMno = WebMno.Trim.Substring(startIndex).Trim
                 End If
@@ -769,7 +779,7 @@ Public Class clsGenerateScript
         Dim PrimaryList As New ArrayList()
         ' Key names are upper-cased to match the upper-cased column names used in the SQL
         ' fragments.
-        PrimaryList = New ArrayList(Split(PrimaryFieldsName.ToUpper, ","))
+        PrimaryList = New ArrayList(Split(PrimaryFieldsName.ToUpper, ",").Select(Function(s) s.Trim()).ToArray())
         For Each it In PrimaryList
             it = it.ToString.Trim
             If PFVC = "" Then
