@@ -22,7 +22,11 @@ Public Class frmBillSettingSync
         On Error Resume Next
         ProgressBar1.Value = e.ProgressPercentage
         lblPer.Text = e.ProgressPercentage & " %"
-        If e.ProgressPercentage = 100 Then
+    End Sub
+
+    Private Sub WC_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles wc.DownloadFileCompleted
+        On Error Resume Next
+        If e.Error Is Nothing AndAlso Not e.Cancelled Then
             dmUnzipFile(Application.StartupPath & "\OPERATION\BILLSET" & "\pmsBillSet.zip")
             lblPrg.Text = "Bill settings download completed."
             '********************** For bill setting connection *******************************
@@ -215,12 +219,17 @@ salir:
     End Function
 
     Private Function dmUnzipFile(ByVal flName As String, Optional ByVal incWndRpt As Boolean = False)
+        If lCon.State <> ConnectionState.Closed Then
+            lCon.Close()
+            OleDbConnection.ReleaseObjectPool()
+        End If
         Dim pthToZipFl As String = Application.StartupPath
         Dim zipFl As ZipFile = New ZipFile
         zipFl = ZipFile.Read(flName)
         Dim entryFl As ZipEntry
         Dim fldNm As String = ""
         Dim strArr() As String
+        Try
         For Each entryFl In zipFl
             If Not dmIsInsideFolder(pthToZipFl, entryFl.FileName) Then
                 Continue For
@@ -240,6 +249,9 @@ salir:
                 entryFl.Extract(pthToZipFl, ExtractExistingFileAction.DoNotOverwrite)
             End If
         Next
+        Finally
+            zipFl.Dispose()
+        End Try
         If fldNm <> "" Then
             Try
                 Dim dir As New DirectoryInfo(Application.StartupPath & "/" + fldNm)
@@ -265,7 +277,8 @@ salir:
                 GC.Collect()
                 GC.WaitForPendingFinalizers()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
+                Throw
             End Try
         End If
         pthToZipFl = Nothing
@@ -411,7 +424,8 @@ err:
             Resume
         End If
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\frmBillSettingSyncSaveErr.txt", "  LN: -" & strLn & Err.Number.ToString & " -Run Time Ex:(" & Err.Description & ") Fun:" & methodName & vbNewLine, True)
-        Resume Next
+        MessageBox.Show(Err.Description)
+        Return 0
     End Function
     Private Function dmSaveDistributionPara() As Integer
         On Error GoTo err
@@ -483,7 +497,8 @@ err:
             Resume
         End If
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\frmBillSettingSyncSaveErr.txt", "  LN: -" & strLn & Err.Number.ToString & " -Run Time Ex:(" & Err.Description & ") Fun:" & methodName & vbNewLine, True)
-        Resume Next
+        MessageBox.Show(Err.Description)
+        Return 0
     End Function
     Private Sub bgw_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bgw.RunWorkerCompleted
 
@@ -549,7 +564,7 @@ err:
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

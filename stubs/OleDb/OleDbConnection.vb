@@ -96,6 +96,12 @@ Namespace Global.System.Data.OleDb
             End If
         End Sub
 
+        ''' <summary>
+        ''' Nothing to release: Close already closes the file, as no connection is pooled here.
+        ''' </summary>
+        Public Shared Sub ReleaseObjectPool()
+        End Sub
+
         Public Shadows Function BeginTransaction() As OleDbTransaction
             Return New OleDbTransaction(Me, Inner.BeginTransaction())
         End Function
