@@ -233,10 +233,11 @@ Public Class frmControlPanel
         Me.MaxTextBox.Text = 1500
         If dr.Length > 0 Then
             Me.MaxTextBox.Text = dr(0).Item("FiledUsedName").ToString
-            ' When the index changes, the handler re-runs the max check against the max just
-            ' loaded. A max below the product count can move an All default to Group.
+            ' The handler runs only when the index changes, so the max check is re-run here
+            ' against the max just loaded. A max below the product count can move an All default to Group.
             Me.ProdShowComboBox.SelectedIndex = Convert.ToInt16(dr(0).Item("fieldvalue1"))
             Me.TakeOrderComboBox.SelectedIndex = Convert.ToInt16(dr(0).Item("FiledValue2"))
+            MaxTextBox_Leave(Me, EventArgs.Empty)
         End If
 
 
