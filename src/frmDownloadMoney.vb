@@ -88,10 +88,10 @@ Public Class frmDownloadMoney
             ws.Url = fls
             Dim sq As String = ""
             Dim dt As New DataTable
-            Dim cn As New OleDbConnection
+            Dim cnt As Integer = 0
+            Using cn As New OleDbConnection
             cn.ConnectionString = ConnectionString
             cn.Open()
-            Dim cnt As Integer = 0
             For Each drw As DataGridViewRow In dg.Rows
                 If drw.Cells(0).Value = False Then
                 Else
@@ -210,6 +210,7 @@ Nno:
 
                 End If
             Next
+            End Using
             pBar.Visible = False
             lblProg.Visible = False
             MsgBox("Total " & cnt.ToString & " Money Receipt Has Been Imported!" & _
