@@ -12,8 +12,8 @@ Imports System.Net.Security
 ''' </summary>
 Public Class frmDownloadParty
     ''' <summary>
-    ''' Form-level data set read by btnDownload; the download does not clear it, so a second click
-    ''' submits the same rows again.
+    ''' Form-level data set read by btnDownload; the download empties it, so a second click
+    ''' submits no rows until new data is loaded.
     ''' </summary>
     Dim dsOnlineParty As New DataSet
     Private Sub btnShowEcommerceDownloadOption_MouseClick(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles lblEcommDownOption.MouseClick, btnShowEcommerceDownloadOption.MouseClick
@@ -190,6 +190,7 @@ Public Class frmDownloadParty
         ' DataSource is set.
         dg.DataSource = Nothing
         dg.Rows.Clear()
+        dsOnlineParty.Clear()
     End Sub
 
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
