@@ -41,6 +41,7 @@ Partial Public Class frmFrmPMSDataIntegration
         ElseIf dtSpecial.Rows(0)("FieldValue1") = 1 Then
             Sql = "UPDATE PARAMETER2 SET FIELDVALUE1=0 WHERE FIELDNAME1='REMOVESPACELCHARCTER'"
         ElseIf dtSpecial.Rows(0)("FieldValue1") = 0 Then
+            objConnection.Close()
             Exit Function
         End If
         Try
