@@ -49,7 +49,9 @@ Public Class frmUser
             Else
                 cbAllowAppLogin.Checked = False
             End If
-            txtAccountName.Text = txtAccountName.Text.Substring(0, txtAccountName.Text.IndexOf("Mobile") - 1).Trim
+            If txtAccountName.Text.IndexOf("Mobile") > 0 Then
+                txtAccountName.Text = txtAccountName.Text.Substring(0, txtAccountName.Text.IndexOf("Mobile") - 1).Trim
+            End If
             txtUserID.Enabled = False
             txtMobileNo.Enabled = False
             txtUserName.Enabled = False
@@ -250,10 +252,10 @@ Public Class frmUser
             sSQL = "INSERT INTO APPUSER(UserID,EmailId,MobileNo,PassCode,UserName,PartyCode,UserGroup,AllowAppLogin,CreationDate) values(?,?,?,?,?," + Val(txtAccountName.Tag).ToString + "," + userGroupValue.ToString + "," + allowAppValue.ToString + ",#" + Format(Now.Date, "MM/dd/yyyy") + "#" + ")"
         End If
 
-        Dim cn As OleDbConnection = New OleDbConnection
+        Dim i As Integer
+        Using cn As OleDbConnection = New OleDbConnection
         cn.ConnectionString = ConnectionString
         cn.Open()
-        Dim i As Integer
         Using cm As OleDb.OleDbCommand = New OleDb.OleDbCommand
             cm.CommandText = sSQL
             cm.Connection = cn
@@ -273,7 +275,7 @@ Public Class frmUser
             End If
             i = cm.ExecuteNonQuery()
         End Using
-        cn.Close()
+        End Using
 
         If i > 0 Then
             If flag = True Then
@@ -358,6 +360,7 @@ Public Class frmUser
     End Sub
 
     Private Sub UserDataGridView_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles UserDataGridView.CellClick
+        If UserDataGridView.SelectedCells.Count = 0 Then Exit Sub
         Dim SelectedIndex As Int32 = UserDataGridView.SelectedCells(0).RowIndex
 
         Select Case UserDataGridView.Rows.Item(SelectedIndex).Cells("UG").Value
