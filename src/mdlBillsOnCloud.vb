@@ -118,7 +118,7 @@ Module mdlBillsOnCloud
         ' This checks 101 times at one-second intervals, so the wait is at most about 10 s plus
         ' 101 s.
         For lForCheck = 0 To 100
-            If File.Exists(localFName) = False Then
+            If File.Exists(localFName) = False OrElse IsBillFileReady(localFName) = False Then
                 Threading.Thread.Sleep(1000)
             Else
                 isBillCreated = True
@@ -153,7 +153,7 @@ Module mdlBillsOnCloud
     ''' name it was given. It does not wait for the process to finish.
     ''' </summary>
     Public Function PrintDialogPrint_PDF(ByVal Tag As String, ByVal invno As String, ByVal recordName As String, ByVal LoginOperator As String, ByVal ConnectionString As String) As String
-        On Error Resume Next
+        On Error GoTo PrintFailed
         If recordName = "" Then
             Return ""
         End If
@@ -194,6 +194,18 @@ Module mdlBillsOnCloud
         Dim process1 As Process = New Process()
         Process.Start(psi)
         Return printFileName
+PrintFailed:
+        Return ""
+    End Function
+
+    Private Function IsBillFileReady(ByVal path As String) As Boolean
+        Try
+            Using fs As New FileStream(path, FileMode.Open, FileAccess.Read, FileShare.None)
+            End Using
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
     End Function
     ''' <summary>
     ''' Sends the file in 32768-byte chunks, each tagged with its starting byte offset. Returns
@@ -231,14 +243,15 @@ Module mdlBillsOnCloud
 
                 Dim getString As String
                 Dim lCount_ As Integer
-                ' The same chunk is retried while the service answers "FAIL". Any other reply,
-                ' including an empty one after an exception, counts as accepted.
+                ' The same chunk is retried while the service answers "FAIL" or the call throws.
+                ' Any other reply counts as accepted.
                 While (1)
                     getString = ""
 
                     Try
                         getString = wbSMSAPI.asUploadBillsOnCloud(asFName, StreamBuffer, Start)
                     Catch ex As Exception
+                        getString = "FAIL"
                     End Try
                     lCount_ = lCount_ + 1
                     If getString = "FAIL" Then
@@ -269,10 +282,15 @@ Module mdlBillsOnCloud
 
 
             'billonservererror.txt
-            Dim objWriter As New System.IO.StreamWriter(Application.StartupPath + "\pmsbillonservererror.txt", False)
+            Dim objWriter As New System.IO.StreamWriter(Application.StartupPath + "\operation\errorlog\pmsbillonservererror.txt", False)
             objWriter.Write(ex.Message)
             objWriter.Close()
             asUploadBillOnCloud = "FAILED"
+        End Try
+        Try
+            wbSMSAPI.Close()
+        Catch closeEx As Exception
+            wbSMSAPI.Abort()
         End Try
       
     End Function
