@@ -29,15 +29,19 @@ Module mdlCommon
         Dim testPath As String = ""
         testPath = "http://www.connectivity-check.example/fl/index.aspx"
         Try
-            Dim stream As IO.Stream = clnt.OpenRead(testPath)
-            Dim reader As New IO.StreamReader(stream)
-            Dim response As String = ""
-            response = reader.ReadToEnd()
-            stream.Close()
-            reader.Close()
+            Using stream As IO.Stream = clnt.OpenRead(testPath)
+                Using reader As New IO.StreamReader(stream)
+                    Dim response As String = ""
+                    response = reader.ReadToEnd()
+                    stream.Close()
+                    reader.Close()
+                End Using
+            End Using
             asCheckInternetConnection = True
         Catch ex As Exception
             asCheckInternetConnection = False
+        Finally
+            clnt.Dispose()
         End Try
     End Function
     ''' <summary>
@@ -65,13 +69,16 @@ Module mdlCommon
         Dim no_ As Integer = 0
         Try
 
-            Dim cmd As New OleDbCommand
-            Dim conn As New OleDbConnection(ConnectionString)
-            conn.Open()
-            cmd = New OleDbCommand(Query, conn)
-            no_ = cmd.ExecuteNonQuery()
-            cmd.Dispose()
-            conn.Close()
+            Using cmd As New OleDbCommand
+                Using conn As New OleDbConnection(ConnectionString)
+                    conn.Open()
+                    cmd.CommandText = Query
+                    cmd.Connection = conn
+                    no_ = cmd.ExecuteNonQuery()
+                    cmd.Dispose()
+                    conn.Close()
+                End Using
+            End Using
             Return no_
         Catch ex As Exception
             Return no_
@@ -98,13 +105,13 @@ Module mdlCommon
 
             Dim smtp As New System.Net.Mail.SmtpClient
 
-            smtp.Credentials = New System.Net.NetworkCredential(mailName, "")
+            smtp.Credentials = New System.Net.NetworkCredential(mailName, password)
 
             smtp.Host = "smtp.gmail.com"
 
             smtp.Port = 587
 
-            smtp.EnableSsl = False
+            smtp.EnableSsl = True
 
             smtp.Send(Msg)
 
