@@ -370,6 +370,7 @@ Module mdlLoyalty
         Dim cnAircompRD As New OleDbConnection(AirConStr)
         Dim cnMain As New OleDbConnection(MainConnection)
         Dim FName As String = UrFile.Substring(UrFile.LastIndexOf(" \ ") + 1)
+        Try
         dmOpenOleDbConnectionWithRetry(cnAircompRD)
         dmOpenOleDbConnectionWithRetry(cnAir)
         dmOpenOleDbConnectionWithRetry(cnMain)
@@ -383,7 +384,7 @@ Module mdlLoyalty
         daB.Dispose()
         Dim minDate As Date
         Dim cndt As Boolean = False
-        If dt.Rows.Count > 0 Then
+        If dt.Rows.Count > 0 AndAlso Not IsDBNull(dt.Rows(0)("mDate")) Then
             minDate = dt.Rows(0)("mDate")
             cndt = True
         End If
@@ -392,7 +393,7 @@ Module mdlLoyalty
         If cndt = True Then
             SQL = "Select b.invno, count(c.invno) As tot,l.CardType, l.CardNo As [CardTypeNo], l.CardNoText,l.CardNoSeries,ct.LoylityAc,ct.CvalidDate   " &
                       " from((sale b " &
-                       "left join [; PWD=;DATABASE=D:\chk\pmswnet\120520\PMSUR1.accdb].[sale_loyalty] as c on b.invno=c.invno) " &
+                       "left join [; PWD=;DATABASE=" & cnAir.DataSource & "].[sale_loyalty] as c on b.invno=c.invno) " &
                         " inner join LoyaltyParty l on b.pcode=l.pcode)   " &
                         "inner join LoyaltyCardType ct on l.cardtype=ct.CardTypeNo  " &
                          "where b.invdate>=#" & Format(minDate, "MM/dd/yyyy") & "# " &
@@ -615,6 +616,11 @@ Module mdlLoyalty
         dtSale.Dispose()
         dtLs.Dispose()
         dt.Dispose()
+        Finally
+            cnAir.Close()
+            cnAircompRD.Close()
+            cnMain.Close()
+        End Try
     End Function
     Public Function asCreateLoyalty_G060720(ByVal AirConStr As String, ByVal UConstr As String)
         Dim SQL As String
@@ -691,7 +697,7 @@ Module mdlLoyalty
             str_invno1 = dr("invno").ToString
             dtbg = New DataTable
             dv = dtSale.DefaultView
-            dv.RowFilter = "invno='" & str_invno & "'"
+            dv.RowFilter = "invno='" & str_invno1 & "'"
 
 
             dtbg = dv.ToTable()
@@ -721,9 +727,9 @@ Module mdlLoyalty
                     Dim ApVya As Integer = 1
 
                     If drLsDetail(0)("ApplyOn") = "AMOUNT" Then
-                        AmoouSlab = dtSh(0)("amount")
+                        AmoouSlab = drD("amount")
                     Else
-                        AmoouSlab = dtSh(0)("InvoiceBillAmt")
+                        AmoouSlab = drD("InvoiceBillAmt")
                         ApVya = 2
                     End If
                     If drLsDetail(0)("slabRs") = 1 Then
@@ -737,7 +743,7 @@ Module mdlLoyalty
 
                     If pointValGot > 0 Then
                         Dim FDate As String = "NULL"
-                        Dim TDate As String
+                        Dim TDate As String = "NULL"
                         If Not IsDBNull(drLsDetail(0)("FDate")) Then
                             FDate = "#" & (Format(drLsDetail(0)("FDate"), "MM/dd/yyyy")) & "#"
                         End If
@@ -750,7 +756,7 @@ Module mdlLoyalty
                             strRedeemptype = strRedeemptype & "," & lst(i).ToString
                         End If
 
-                        SQL = "INSERT INTO SALE_LOYALTY(INVNO, PCODE,AMOUNT,APPLYON,PNO1, totalpoint,totalpointvalue,validFrm,validTo) VALUES('" & str_invno1 & "'," & dr("PCODE") & "," & AmoouSlab & "," & ApVya & "," & drD("PNO1") & "," & pointGot.ToString & "," & pointValGot.ToString() & "#" & drLsDetail(0)("slabRs") & "," & FDate & "," & TDate & ")"
+                        SQL = "INSERT INTO SALE_LOYALTY(INVNO, PCODE,AMOUNT,APPLYON,PNO1, totalpoint,totalpointvalue,validFrm,validTo) VALUES('" & str_invno1 & "'," & dr("PCODE") & "," & AmoouSlab & "," & ApVya & "," & drD("PNO1") & "," & pointGot.ToString & "," & pointValGot.ToString() & "," & FDate & "," & TDate & ")"
 
                         Using command As OleDbCommand = New OleDbCommand
                             command.CommandText = SQL
@@ -794,7 +800,7 @@ Module mdlLoyalty
                 cnSaleFD.ConnectionString = UConstr
                 dmOpenOleDbConnectionWithRetry(cnSaleFD)
                 '---------read invoice detail file
-                Dim inv_read As StreamReader = New StreamReader(currloc)
+                Using inv_read As StreamReader = New StreamReader(currloc)
                 Dim line As String = ""
                 Dim lineNo As Integer = 0
                 Dim invNo As String = ""
@@ -811,7 +817,7 @@ Module mdlLoyalty
                         Dim arr() As String = Split(line, "|-|")
                         If arr(0).Trim = "" Then Continue While
 
-                        strUpdateLdetials = "'"
+                        strUpdateLdetials = ""
                         Dim keyField As String = ""
                         If arr(1) = "P" Then
                             strUpdateLdetials = "INSERT INTO LoyaltyRedeem (" & SaleFields & ") VALUES(?,?,?,0,0,?,?,?,?,?,?,?)"
@@ -865,6 +871,8 @@ Module mdlLoyalty
 
                 End While
                 inv_read.Close()
+                End Using
+                cnSaleFD.Close()
                 '----------------------
 
             End If
@@ -872,6 +880,7 @@ Module mdlLoyalty
             If cnSaleFD.State = ConnectionState.Open Then
                 cnSaleFD.Close()
             End If
+            Throw
         End Try
     End Sub
     Public Sub asDeleteUpdateLoyalty(ByVal UConstr As String, ByVal InvNo As String)
@@ -915,7 +924,7 @@ Module mdlLoyalty
                     schemeNo = dr("schemeno")
                     SQL = "Update LoyaltySaleDetail set pointtaken=pointtaken-?, pointtakenvalue=pointtakenvalue-? where  invno=? and " & keyField & "=? and  schemeno=?"
                 End If
-                If SQL <> "" Then
+                If matchedField <> "" Then
                     Using command As OleDbCommand = New OleDbCommand
                         command.CommandText = SQL
                         command.Connection = cnsaleFD
@@ -945,6 +954,7 @@ Module mdlLoyalty
             If cnsaleFD.State = ConnectionState.Open Then
                 cnsaleFD.Close()
             End If
+            Throw
         End Try
     End Sub
     Public Sub asDeleteUpdateLoyalty(ByVal UConstr As String, ByVal InvNo As String, ByVal EntryMode As Integer)
