@@ -39,6 +39,8 @@ Public Class RemoteDatabaseTests
                 form.btnDownload.PerformClick()
                 Assert.StartsWith("Total 1 Party Has Been Imported!", boxes.Last)
                 Assert.Equal("Online Buyer", company.Scalar("SELECT pname FROM party WHERE pcode=300"))
+                form.btnDownload.PerformClick()
+                Assert.StartsWith("Total 0 Party Has Been Imported!", boxes.Last)
 
                 remote.Execute("UPDATE party SET phone1='9899999999' WHERE pcode=201")
                 form.btnSearch.PerformClick()

@@ -48,10 +48,12 @@ Public Class SettingsTests
                 Assert.Equal("9876500000", form.TxtMobileNo.Text)
                 form.Chkshowmrp.Checked = True
                 form.Rbgroup.Checked = True
+                form.RdDesc.Checked = True
                 form.BtnSubmit.PerformClick()
             End Using
             Assert.Equal("Submit Successful", boxes.Last)
             Dim rows = company.Query("SELECT * FROM webRelatedParameter")
+            Assert.Single(rows.Select("FIELDNAME1='PMSAPPCATELOGESHOWSALERATE'"))
             Assert.Equal(1.0, rows.Select("FIELDNAME1='PMSAPPCATELOGESHOWMRP'")(0)("FIELDVALUE1"))
             Assert.Equal("Tablets", rows.Select("FIELDNAME1='PMSAPPCATELOGEPRODUCT'")(0)("FiledUsedName"))
             Assert.Equal("Sun Retail", rows.Select("FIELDNAME1='PMSAPPCATELOGROUPCOMPANY'")(0)("FiledUsedName"))
@@ -61,7 +63,12 @@ Public Class SettingsTests
                 Assert.True(form.Chkshowmrp.Checked)
                 Assert.True(form.Rbgroup.Checked)
                 Assert.Equal("Tablets", form.GCompComboBox.Text)
+                ' Answering No to the question saves nothing.
+                boxes.Answer = DialogResult.No
+                form.Chkshowmrp.Checked = False
+                form.BtnSubmit.PerformClick()
             End Using
+            Assert.Equal(1.0, company.Scalar("SELECT FIELDVALUE1 FROM webRelatedParameter WHERE FIELDNAME1='PMSAPPCATELOGESHOWMRP'"))
         End Using
     End Sub
 
