@@ -4,11 +4,11 @@ Imports System.Runtime.ExceptionServices
 
 Partial Public Class frmFrmPMSDataIntegration
 
-    Partial Friend NotInheritable Class g
+    Partial Friend NotInheritable Class TableUploader
         ''' <summary>
         ''' Registration number the receiver calls are made for.
         ''' </summary>
-        Public bo As String
+        Public RegistrationNo As String
     End Class
 
     ''' <summary>

@@ -99,10 +99,10 @@ Partial Public Class frmFrmPMSDataIntegration
             RunServerSchemaMaintenance(sync, uploadAuthorization, warnings)
 
             Dim tableList As DataTable = ExecuteResponsiveOperation(Function() receiver.asGetEcommTableList(), "Reading the upload table list...", "Upload table list")
-            Dim uploader As New g() With {.bp = receiver, .bo = lblRegNo.Text.Trim(), .bz = New clsGenerateScript(), .bu = integrityRepairRequired,
-                                          .ca = lblRegNo.Text.Trim() & "_" & DateTime.Now.ToString("yyyyMMddHHmmss"), .bv = If(cbUploadAll.Checked, "", ChangedProductCodes()),
-                                          .cc = New Dictionary(Of String, IList(Of String))(StringComparer.OrdinalIgnoreCase)}
-            uploader.ce = New UploadOperationContext(Nothing) With {.UploadAuth = uploadAuthorization, .Connection = New OleDbConnection(conStr), .Owner = Me}
+            Dim uploader As New TableUploader() With {.Receiver = receiver, .RegistrationNo = lblRegNo.Text.Trim(), .ScriptGenerator = New clsGenerateScript(), .IntegrityRepairRequired = integrityRepairRequired,
+                                          .UniqueId = lblRegNo.Text.Trim() & "_" & DateTime.Now.ToString("yyyyMMddHHmmss"), .ProductCodes = If(cbUploadAll.Checked, "", ChangedProductCodes()),
+                                          .UploadedFieldNames = New Dictionary(Of String, IList(Of String))(StringComparer.OrdinalIgnoreCase)}
+            uploader.Context = New UploadOperationContext(Nothing) With {.UploadAuth = uploadAuthorization, .Connection = New OleDbConnection(conStr), .Owner = Me}
             pbar.Minimum = 0
             pbar.Maximum = Math.Max(1, tableList.Rows.Count)
             Dim rows As List(Of DataRow) = tableList.Rows.Cast(Of DataRow)().ToList()
@@ -115,12 +115,12 @@ Partial Public Class frmFrmPMSDataIntegration
                 Next
             End If
 
-            If EcommerceUploadSelectionPolicy.ShouldUploadProductImages(uploader.bs, uploader.cd) Then
+            If EcommerceUploadSelectionPolicy.ShouldUploadProductImages(uploader.ProductTableSeen, uploader.ProductTableCompleted) Then
                 UploadProductImages(sync, uploadAuthorization, warnings, failures)
             End If
             If _uploadDebugEnabled Then
-                RunDevelopmentDataAudit(conStr, uploader.bo, receiver, uploadAuthorization, uploader.cc, failures)
-                RunDevelopmentImageAudit(conStr, uploader.bo, receiver, uploadAuthorization, failures, New HashSet(Of String)(StringComparer.OrdinalIgnoreCase))
+                RunDevelopmentDataAudit(conStr, uploader.RegistrationNo, receiver, uploadAuthorization, uploader.UploadedFieldNames, failures)
+                RunDevelopmentImageAudit(conStr, uploader.RegistrationNo, receiver, uploadAuthorization, failures, New HashSet(Of String)(StringComparer.OrdinalIgnoreCase))
             End If
             If EcommerceUploadSelectionPolicy.ShouldAdvanceLocalSyncWatermark(failures.Count > 0) Then
                 pmsRunQuery("DELETE FROM userlog", conStr)
@@ -204,8 +204,8 @@ Partial Public Class frmFrmPMSDataIntegration
         Dim imageDirectory As String = Path.Combine(Application.StartupPath, "ProductPhotograph")
         Dim statusPath As String = Path.Combine(imageDirectory, ProductImageLocalStatusStore.StatusFileName)
         Dim localStatus As ProductImageUploadInventory = ProductImageLocalStatusStore.Load(statusPath)
-        Dim owner As New ImageUploadOwner(Nothing) With {.Parent = New g() With {.bp = receiver, .bo = registrationNumber,
-                                                                                  .ce = New UploadOperationContext(Nothing) With {.UploadAuth = uploadAuthorization, .Owner = Me}}}
+        Dim owner As New ImageUploadOwner(Nothing) With {.Parent = New TableUploader() With {.Receiver = receiver, .RegistrationNo = registrationNumber,
+                                                                                  .Context = New UploadOperationContext(Nothing) With {.UploadAuth = uploadAuthorization, .Owner = Me}}}
         Dim missing As New List(Of String)()
         Dim uploaded As Integer = 0
         Dim names As List(Of String) = LoadReferencedProductImageNames()
