@@ -11,37 +11,6 @@ Namespace pmsservice
     
     Partial Public Class pmsWebService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
-        
-        '''<remarks/>
-        Public Event pmsGetSizeInformationForCloudCompleted As pmsGetSizeInformationForCloudCompletedEventHandler
-        
-        '''<remarks/>
-        Public Event mpUploadOrderToXMLWithBatchAndTaxdiscountSchemeCompleted As mpUploadOrderToXMLWithBatchAndTaxdiscountSchemeCompletedEventHandler
-        
-        '''<remarks/>
-        Public Event mpUploadPOrderToXMLWithBatchAndTaxdiscountSchemeCompleted As mpUploadPOrderToXMLWithBatchAndTaxdiscountSchemeCompletedEventHandler
-        
-        '''<remarks/>
-        Public Event mpReturnTableDetailsMasterAutoRefreshCompleted As mpReturnTableDetailsMasterAutoRefreshCompletedEventHandler
-        
-        '''<remarks/>
-        Public Event mpReturnTableDetailsTransactionAutoRefreshCompleted As mpReturnTableDetailsTransactionAutoRefreshCompletedEventHandler
-        
-        '''<remarks/>
-        Public Event mpReturnTableDetailsOthMasterAutoRefreshCompleted As mpReturnTableDetailsOthMasterAutoRefreshCompletedEventHandler
-        
-        '''<remarks/>
-        Public Event mpReturnTableDetailsMasterAutoRefresh1Completed As mpReturnTableDetailsMasterAutoRefresh1CompletedEventHandler
-        
-        '''<remarks/>
-        Public Event mpReturnTableDetailsTransactionAutoRefresh1Completed As mpReturnTableDetailsTransactionAutoRefresh1CompletedEventHandler
-        
-        '''<remarks/>
-        Public Event mpReturnTableDetailsTransactionDetailAutoRefreshCompleted As mpReturnTableDetailsTransactionDetailAutoRefreshCompletedEventHandler
-        
-        '''<remarks/>
-        Public Event pmsGetLicInformationCompleted As pmsGetLicInformationCompletedEventHandler
-        
         '''<remarks/>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mpWriteToTextFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.[Description].SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function mpWriteToTextFile(ByVal Filename As String, ByVal text1 As String) As String
