@@ -168,8 +168,7 @@ Public Class asFrmDownloadDbFromPMSCloud
                         If cycles >= 5 Then
                             speed = 4096 * 5 / (timer.ElapsedMilliseconds / 1000)
                             cycles = 0
-                            timer.Reset()
-                            timer.Start()
+                            timer.Restart()
                         End If
                     Loop
                     response.GetResponseStream().Close()

@@ -781,7 +781,6 @@ Public Class clsGenerateScript
         ' fragments.
         PrimaryList = New ArrayList(Split(PrimaryFieldsName.ToUpper, ",").Select(Function(s) s.Trim()).ToArray())
         For Each it In PrimaryList
-            it = it.ToString.Trim
             If PFVC = "" Then
                 PFVC = " a.[" & it & "] = b.[" & it & "]"
             Else

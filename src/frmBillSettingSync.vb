@@ -282,7 +282,6 @@ salir:
             End Try
         End If
         pthToZipFl = Nothing
-        zipFl.Dispose()
         zipFl = Nothing
         entryFl = Nothing
         fldNm = Nothing

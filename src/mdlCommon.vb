@@ -33,8 +33,6 @@ Module mdlCommon
                 Using reader As New IO.StreamReader(stream)
                     Dim response As String = ""
                     response = reader.ReadToEnd()
-                    stream.Close()
-                    reader.Close()
                 End Using
             End Using
             asCheckInternetConnection = True
@@ -75,8 +73,6 @@ Module mdlCommon
                     cmd.CommandText = Query
                     cmd.Connection = conn
                     no_ = cmd.ExecuteNonQuery()
-                    cmd.Dispose()
-                    conn.Close()
                 End Using
             End Using
             Return no_

@@ -870,7 +870,6 @@ Module mdlLoyalty
                     lineNo = lineNo + 1
 
                 End While
-                inv_read.Close()
                 End Using
                 cnSaleFD.Close()
                 '----------------------
