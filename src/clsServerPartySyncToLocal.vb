@@ -701,13 +701,13 @@ Public Class clsServerPartySyncToLocal
         ''' </summary>
         Private Function getInsertColValues(ByVal colname As String, ByVal DataType As String, ByVal r As DataRow, Optional ByVal ForSql As Boolean = False) As String
             Dim strRet As String = ""
-            ' Null text is stored as an empty string and null numbers as 0. Only dates keep NULL,
-            ' so nulls in text and numeric columns are not preserved by either direction.
+            ' Null text is stored as an empty string and any other null, such as a number or a boolean,
+            ' as 0. Only dates keep NULL, so other nulls are not preserved by either direction.
             If IsDBNull(r(colname)) And DataType = "System.String" Then
                 strRet = "'',"
             ElseIf IsDBNull(r(colname)) And DataType = "System.DateTime" Then
                 strRet = "NULL,"
-            ElseIf IsDBNull(r(colname)) And (DataType = "int" Or DataType = "System.Int16" Or DataType = "System.Int32" Or DataType = "System.Double") Then
+            ElseIf IsDBNull(r(colname)) Then
                 strRet = "0,"
             ElseIf DataType = "System.String" Then
                 strRet = "'" & r(colname).ToString.Replace("'", "''") & "',"
@@ -751,7 +751,7 @@ Public Class clsServerPartySyncToLocal
                 strRet = "[" & colname & "]=" & "'',"
             ElseIf IsDBNull(r(colname)) And DataType = "System.DateTime" Then
                 strRet = "[" & colname & "]=" & "NULL,"
-            ElseIf IsDBNull(r(colname)) And (DataType = "int" Or DataType = "System.Int16" Or DataType = "System.Int32" Or DataType = "System.Double") Then
+            ElseIf IsDBNull(r(colname)) Then
                 strRet = "[" & colname & "]=0,"
             ElseIf DataType = "System.String" Then
                 strRet = "[" & colname & "]=" & "'" & r(colname).ToString.Replace("'", "''") & "',"

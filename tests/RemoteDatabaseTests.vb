@@ -13,7 +13,8 @@ Public Class RemoteDatabaseTests
             Dim remote = RemoteFile(server)
             remote.Execute("ALTER TABLE party DROP COLUMN city")
             remote.Execute("ALTER TABLE party ADD COLUMN remoteonly varchar(10)")
-            remote.Execute("INSERT INTO party(pcode,pname,accounttype,phone1,cdate,creditlimit,remoteonly) VALUES (101,'Ravi Kumar & Sons',1,'9800000001','2026-11-20 09:30:00',5000,'x'),(201,'Meena Stores',1,'9822222222','2026-11-21 00:00:00',0,'y')")
+            ' Null money and bit values are taken as 0.
+            remote.Execute("INSERT INTO party(pcode,pname,accounttype,phone1,cdate,creditlimit,remoteonly,debit,billwisedetail) VALUES (101,'Ravi Kumar & Sons',1,'9800000001','2026-11-20 09:30:00',5000,'x',NULL,NULL),(201,'Meena Stores',1,'9822222222','2026-11-21 00:00:00',0,'y',NULL,NULL)")
             remote.Execute("INSERT INTO [STATE] VALUES (29,'Karnataka','29')")
             remote.Execute("INSERT INTO JobStatusMaster VALUES (1,'Open',1)")
             remote.Execute("INSERT INTO partydetail(pcode,contactname) VALUES (201,'Meena')")
@@ -33,6 +34,7 @@ Public Class RemoteDatabaseTests
                 Assert.Equal(New DateTime(2026, 11, 20, 9, 30, 0), CDate(ravi("cdate")))
                 Assert.Equal(5000D, CDec(ravi("creditlimit")))
                 Assert.Equal("Meena Stores", company.Scalar("SELECT pname FROM party WHERE pcode=201"))
+                Assert.Equal(0D, CDec(company.Scalar("SELECT debit FROM party WHERE pcode=201")))
                 Assert.Equal("Karnataka", company.Scalar("SELECT statename FROM [STATE] WHERE stateno=29"))
                 Assert.Equal(1L, company.Scalar("SELECT COUNT(*) FROM PartyCreditdetail WHERE pcode=201"))
 
