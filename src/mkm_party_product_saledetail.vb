@@ -245,10 +245,9 @@ Public Class mkm_party_product_saledetail
                 ' WriteSchema keeps the column types, so the file loads back into a DataTable with
                 ' the same columns.
                 newMissList.WriteXml(str, XmlWriteMode.WriteSchema, True)
-
-                adp.Dispose()
-                cn.Close()
             End If
+            adp.Dispose()
+            cn.Close()
 
             tmpStr += vbNewLine & Now.ToString
 

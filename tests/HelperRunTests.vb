@@ -9,6 +9,18 @@ Public Class HelperRunTests
         Return exitCode
     End Function
 
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function readlink(path As String, buffer As Byte(), size As Integer) As Integer
+    End Function
+
+    ''' <summary>
+    ''' How many handles this process holds open on the file, read from /proc/self/fd.
+    ''' </summary>
+    Private Shared Function OpenHandles(file As String) As Integer
+        Dim buffer(4095) As Byte
+        Return IO.Directory.GetFiles("/proc/self/fd").Count(Function(fd) Text.Encoding.UTF8.GetString(buffer, 0, Math.Max(0, readlink(fd, buffer, buffer.Length))) = file)
+    End Function
+
     Private Shared Function SmsFiles() As String()
         Dim outbox = IO.Path.Combine(Application.StartupPath, "SMSMAIL")
         Return If(IO.Directory.Exists(outbox), IO.Directory.GetFiles(outbox), New String() {})
@@ -107,6 +119,9 @@ Public Class HelperRunTests
     <Fact>
     Public Sub MissingInvoiceScanListsTheGapsOfEachSeriesOnceADay()
         Using company As New CompanyFile()
+            ' A scan that finds no gap writes no log and still closes the company file.
+            Run("/missinginv", company.Folder & "\company.accdb", company.ConnectionString)
+            Assert.Equal(0, OpenHandles(company.Path))
             Dim day = Date.Today.ToString("yyyy-MM-dd 00:00:00")
             For Each sale In {"A1", "A2", "A4", "A5", "A8", "B10", "B11", "B14"}
                 company.Execute("INSERT INTO sale(invno,invdate,seriesname,csno) VALUES (@p1,@p2,@p3,@p4)", sale, day, sale.Substring(0, 1), CInt(sale.Substring(1)))
