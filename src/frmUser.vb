@@ -441,6 +441,7 @@ Public Class frmUser
 
             UserDataGridView.Columns.Item("PartyCode").Visible = False
             UserDataGridView.Columns.Item("UG").Visible = False
+            UserDataGridView.Columns.Item("Password").Visible = False
 
             UserDataGridView.Visible = True
             UserDataGridView.Focus()

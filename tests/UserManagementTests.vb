@@ -46,6 +46,7 @@ Public Class UserManagementTests
                 Assert.Equal(1, form.UserDataGridView.Rows.Count)
                 Assert.Equal("9800000001", form.UserDataGridView.Rows(0).Cells("UserID").Value)
                 Assert.Equal("Customer/End User", form.UserDataGridView.Rows(0).Cells("UserGroup").Value)
+                Assert.False(form.UserDataGridView.Columns("Password").Visible)
             End Using
         End Using
     End Sub
